@@ -1,0 +1,4 @@
+Public Class BaseForm2
+    Inherits System.Windows.Forms.Form
+
+End Class
