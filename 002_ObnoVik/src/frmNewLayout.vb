@@ -9,7 +9,7 @@ Imports System.Diagnostics
 
 
 Public Class frmNewLayout
-    Public MainControler As Control
+    Public Property MainControler As Control
 
     Enum UIModule
         Dashboard

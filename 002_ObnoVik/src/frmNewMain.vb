@@ -188,7 +188,7 @@ Public Class frmNewMain
     ''' secure, the message is shown before the disconnect, so the user learns why it dropped.
     ''' </summary>
     Private Sub TimerHeartBeat_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerHeartBeat.Tick
-        CheckUpdate()
+        SimpleUpdate.CheckUpdate()
         If ProcManagement.modProcManagement.is_premium = True Then
             ToolStripStatusLabelAccount.Text = Translate("Account type: Premium")
         Else
@@ -227,7 +227,7 @@ Public Class frmNewMain
     End Sub
 
     Private Sub KontostatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KontostatusToolStripMenuItem.Click
-        MainForm.SetActiveModule(frmNewLayout.UIModule.AccountInformation)
+        SetActiveModule(UIModule.AccountInformation)
         MainForm.Show()
         MainForm.Visible = True
         MainForm.Focus()
@@ -291,7 +291,7 @@ Public Class frmNewMain
     End Sub
 
     Private Sub SupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SupportToolStripMenuItem.Click
-        MainForm.SetActiveModule(frmNewLayout.UIModule.Support)
+        SetActiveModule(UIModule.Support)
         MainForm.Show()
         MainForm.Visible = True
         MainForm.Focus()

@@ -4,7 +4,7 @@ Imports System.Xml
 
 Namespace API
 Public Class UserAccountInformation
-    Inherits Business.API.APIBaseClass
+    Inherits Updater.APIBaseClass
 
     Public Function GetAccountInformation(ByVal Username As String) As DataSet
         Dim ReturnSet As New DataSet("API.UserAccountInformation.GetAccountInformation")

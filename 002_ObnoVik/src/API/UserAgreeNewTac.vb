@@ -4,7 +4,7 @@ Imports System.Xml
 
 Namespace API
 Public Class UserAgreeNewTac
-    Inherits Business.API.APIBaseClass
+    Inherits Updater.APIBaseClass
 
     Public Sub AgreeNewTac(ByVal Username As String)
         Dim ReturnSet As New DataSet("API.UserAccountInformation.AgreeNewTac")

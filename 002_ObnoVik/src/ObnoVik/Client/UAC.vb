@@ -5,7 +5,7 @@ Imports System.ComponentModel
 Imports System.Security.Permissions
 Imports System.Security.Principal
 
-Namespace ObnoVik.Client
+Namespace Global.ObnoVik.Client
     Public Class UAC
 
         Friend Shared Function IsAdmin() As Boolean
