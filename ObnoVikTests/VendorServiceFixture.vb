@@ -1,0 +1,35 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>Hosts the vendor service stand-in in the test process, on a copy of its data folder.</summary>
+Public Class VendorServiceFixture
+    Implements IDisposable
+
+    Public ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "obnovik-standin-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Service As VendorService.Service
+
+    Public Sub New()
+        Directory.CreateDirectory(DataFolder)
+        For Each file As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"), "*", SearchOption.AllDirectories)
+            Dim target As String = Path.Combine(DataFolder, file.Substring(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data").Length + 1))
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            IO.File.Copy(file, target)
+        Next
+        Service = New VendorService.Service(DataFolder)
+        Service.Start()
+    End Sub
+
+    Public Sub SetCurrentVersion(ByVal version As String)
+        File.WriteAllText(Path.Combine(DataFolder, "version.txt"), version)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Service.Stop()
+        Directory.Delete(DataFolder, True)
+    End Sub
+End Class
+
+<CollectionDefinition("vendor service")>
+Public Class VendorServiceCollection
+    Implements ICollectionFixture(Of VendorServiceFixture)
+End Class
