@@ -1,6 +1,8 @@
 ' Stand-in for the vendor's web services (account, update, server list, heartbeat, crash report
 ' and download hosts), which can't be reached here. The hosts are pointed at 127.0.0.1 by setup.sh;
 ' this program answers HTTPS on port 443 and HTTP on port 80 from the files in its data folder.
+' It is also the VPN servers of servers.txt, for the OpenVPN stand-in: it checks each login against
+' the accounts and holds the session that heartbeat and check_ip report.
 ' It is a sign-in and billing service: every account answers is_premium false, and only a test's
 ' own call to Service.SetPremium, in the test's process, makes one premium.
 Imports System.IO
@@ -34,6 +36,7 @@ Public Class Service
 
     ''' <summary>The VPN server of the open session of this machine, or Nothing when none is open.</summary>
     Public Shared SessionServer As String
+    Private sessionClient As TcpClient
 
     Public Sub New(ByVal dataFolder As String)
         Me.dataFolder = dataFolder
@@ -54,8 +57,11 @@ Public Class Service
     End Sub
 
     Public Sub Start()
-        Listen(443, True)
-        Listen(80, False)
+        Listen(443, Sub(c) Serve(c, True))
+        Listen(80, Sub(c) Serve(c, False))
+        For Each port As Integer In ReadRecords("servers.txt").Select(Function(server) CInt(server(2))).Distinct()
+            If port <> 443 AndAlso port <> 80 Then Listen(port, AddressOf ServeVpn)
+        Next
     End Sub
 
     Public Sub [Stop]()
@@ -83,7 +89,36 @@ Public Class Service
         Return records
     End Function
 
-    Private Sub Listen(ByVal port As Integer, ByVal secure As Boolean)
+    ''' <summary>Drops the open VPN session, as a server that goes away does. Only a test calls this.</summary>
+    Public Sub DropSession()
+        sessionClient.Close()
+    End Sub
+
+    ''' <summary>The VPN server: refuses a wrong password or an unpaid account, and otherwise holds the
+    ''' session until the client's OpenVPN goes.</summary>
+    Private Sub ServeVpn(ByVal client As TcpClient)
+        Using client
+            Dim reader As New StreamReader(client.GetStream())
+            Dim writer As New StreamWriter(client.GetStream()) With {.AutoFlush = True}
+            Dim host As String = reader.ReadLine()
+            Dim account As Account = FindAccount(reader.ReadLine())
+            If account Is Nothing OrElse account.Password <> reader.ReadLine() OrElse Not account.IsPremium Then
+                writer.Write("AUTH_FAILED" & vbLf)
+                Return
+            End If
+            sessionClient = client
+            SessionServer = host
+            writer.Write("OK" & vbLf)
+            Try
+                Do While reader.ReadLine() IsNot Nothing
+                Loop
+            Catch ex As Exception
+            End Try
+            If sessionClient Is client Then SessionServer = Nothing
+        End Using
+    End Sub
+
+    Private Sub Listen(ByVal port As Integer, ByVal serve As Action(Of TcpClient))
         Dim listener As New TcpListener(IPAddress.Loopback, port)
         listener.Start()
         listeners.Add(listener)
@@ -91,7 +126,7 @@ Public Class Service
                                 Try
                                     Do
                                         Dim client As TcpClient = listener.AcceptTcpClient()
-                                        ThreadPool.QueueUserWorkItem(Sub() Serve(client, secure))
+                                        ThreadPool.QueueUserWorkItem(Sub() serve(client))
                                     Loop
                                 Catch ex As SocketException
                                 Catch ex As ObjectDisposedException
@@ -101,7 +136,14 @@ Public Class Service
         t.Start()
     End Sub
 
-    Protected Overridable Sub Serve(ByVal client As TcpClient, ByVal secure As Boolean)
+    Private Sub Serve(ByVal client As TcpClient, ByVal secure As Boolean)
+        Dim first(0) As Byte
+        ' A TLS connection opens with a handshake record (0x16); anything else on port 443 is an
+        ' OpenVPN stand-in set to bypass the firewall.
+        If secure AndAlso client.Client.Receive(first, 1, SocketFlags.Peek) = 1 AndAlso first(0) <> &H16 Then
+            ServeVpn(client)
+            Return
+        End If
         Using client
             Try
                 Dim stream As Stream = client.GetStream()

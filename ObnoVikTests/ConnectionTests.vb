@@ -1,0 +1,131 @@
+Imports System.IO
+Imports ObnoVik
+Imports ObnoVik.Business
+Imports Xunit
+
+''' <summary>Closes each modal dialog the client opens and keeps the names of their classes.</summary>
+Friend Class DialogCloser
+    Implements IDisposable
+    Public ReadOnly Closed As New List(Of String)
+    Private ReadOnly timer As New System.Windows.Forms.Timer With {.Interval = 300}
+
+    Public Sub New()
+        AddHandler timer.Tick, Sub()
+                                   For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
+                                       If f.Modal Then
+                                           Closed.Add(f.GetType().Name)
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Dispose()
+    End Sub
+End Class
+
+<Collection("vendor service")>
+Public Class ConnectionTests
+    Implements IDisposable
+
+    Private ReadOnly vendor As VendorServiceFixture
+    Private ReadOnly appData As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+    Private ReadOnly ini As IniFile
+
+    Public Sub New(ByVal vendor As VendorServiceFixture)
+        Me.vendor = vendor
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        LayStandIn("openvpn.exe", "openvpn\bin\openvpn.exe")
+        LayStandIn("tapinstall.exe", "openvpn\driver\i386\tapinstall.exe")
+        File.WriteAllText("tap0901.installed", "")
+        Directory.CreateDirectory(appData)
+        File.Delete(appData & "\proclist.xml")
+        ' XmlDocument.Load takes the client's "\proclist.xml" as a URI, which turns the backslash
+        ' into a folder separator; the link makes both names one file.
+        If Not File.Exists(appData & "/proclist.xml") Then Process.Start("ln", "-s """ & appData & "\proclist.xml"" """ & appData & "/proclist.xml""").WaitForExit()
+        ini = New IniFile(appData & "\obnovik.ini")
+        ini.WriteString("settings", "first_connect", "false")
+        ini.WriteString("settings", "autoreconnect", "false")
+        System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
+        modMain.MainForm = New frmNewLayout
+        modMain.cs = New ClientSettings()
+    End Sub
+
+    ''' <summary>
+    ''' Lays a stand-in into the install folder as the client names it. Mono looks for a program
+    ''' at the path with its backslashes turned into folders but runs it, and File.Exists looks for
+    ''' it, under the literal name, so that name links to the file.
+    ''' </summary>
+    Private Shared Sub LayStandIn(ByVal built As String, ByVal windowsName As String)
+        Dim unixName As String = windowsName.Replace("\", "/")
+        Directory.CreateDirectory(Path.GetDirectoryName(unixName))
+        File.Copy(built, unixName, True)
+        File.Delete(windowsName)
+        Process.Start("chmod", "+x " & unixName).WaitForExit()
+        Process.Start("ln", "-s " & unixName & " '" & windowsName & "'").WaitForExit()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        modMain.SigDisconnect(True, False)
+        vendor.Service.SetPremium("demo", False)
+    End Sub
+
+    Private Function Connect(ByVal username As String, ByVal password As String) As List(Of String)
+        modMain.cs.username = username
+        modMain.cs.password = password
+        Using closer As New DialogCloser
+            modMain.SigConnect(username, password)
+            Return closer.Closed
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub PremiumAccountConnectsSecurelyAndDisconnectsWithTheConnectionGuard()
+        vendor.Service.SetPremium("demo", True)
+        Dim marker As String = Path.Combine(Path.GetTempPath(), "obnovik-opened")
+        File.Delete(marker)
+        File.WriteAllText("open-on-connect.sh", "#!/bin/sh" & vbLf & "touch " & marker & vbLf)
+        Process.Start("chmod", "+x open-on-connect.sh").WaitForExit()
+        Dim running As Process = Process.Start("sleep", "300")
+        ProcManagement.modProcManagement.AddProcess(Path.GetFullPath("open-on-connect.sh"), "open")
+        ProcManagement.modProcManagement.AddProcess("/usr/bin/sleep", "close")
+
+        Connect("demo", "demo123")
+        Assert.True(modMain.IsConnected)
+        Assert.Equal("Your connection is now secure", modMain.MainForm.KryptonLabelConnectionStatus.Text)
+        Assert.True(modMain.MainForm.ToolStripMenuItemDisconnect.Enabled)
+        Assert.True(API.modAPI.CheckIsIPSEcure())
+        Threading.Thread.Sleep(1000)
+        Assert.True(File.Exists(marker))
+
+        modMain.SigDisconnect(True, False)
+        Assert.False(modMain.IsConnected)
+        Assert.Equal("Connection is not secure", modMain.MainForm.KryptonLabelConnectionStatus.Text)
+        Assert.True(running.WaitForExit(5000))
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordOfAPremiumAccountIsReported()
+        vendor.Service.SetPremium("demo", True)
+        Assert.Equal(New String() {"MessageBoxForm"}, Connect("demo", "wrong").ToArray())
+        Assert.False(modMain.IsConnected)
+    End Sub
+
+    <Fact>
+    Public Sub UnpaidAccountGetsTheSubscriptionDialog()
+        Assert.Equal(New String() {"dlgNotPremium"}, Connect("demo", "demo123").ToArray())
+        Assert.False(modMain.IsConnected)
+        Assert.Equal("", New ClientSettings().username)
+    End Sub
+
+    <Fact>
+    Public Sub MissingTapAdapterIsReinstalledAndTheConnectionGoesOn()
+        vendor.Service.SetPremium("demo", True)
+        File.Delete("tap0901.installed")
+        Connect("demo", "demo123")
+        Assert.True(File.Exists("tap0901.installed"))
+        Assert.True(modMain.IsConnected)
+    End Sub
+End Class
