@@ -80,6 +80,10 @@ Public Class ucMainProcManagement
 
     End Sub
 
+    Private Sub ListViewProcesses_ItemChecked(sender As Object, e As System.Windows.Forms.ItemCheckedEventArgs) Handles ListViewProcesses.ItemChecked
+        ChangeActiveStatus(e.Item.Text, e.Item.Checked)
+    End Sub
+
     Private Sub ListViewProcesses_ItemSelectionChanged(sender As Object, e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles ListViewProcesses.ItemSelectionChanged
         ' The designer starts Remove disabled; this keeps it enabled only while something is
         ' selected.
