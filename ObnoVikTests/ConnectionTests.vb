@@ -70,6 +70,8 @@ Public Class ConnectionTests
     Public Sub Dispose() Implements IDisposable.Dispose
         modMain.SigDisconnect(True, False)
         vendor.Service.SetPremium("demo", False)
+        ClientSettings.Clear()
+        File.Delete(appData & "\proclist.xml")
     End Sub
 
     Private Function Connect(ByVal username As String, ByVal password As String) As List(Of String)

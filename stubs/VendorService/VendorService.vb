@@ -89,11 +89,6 @@ Public Class Service
         Return records
     End Function
 
-    ''' <summary>Drops the open VPN session, as a server that goes away does. Only a test calls this.</summary>
-    Public Sub DropSession()
-        sessionClient.Close()
-    End Sub
-
     ''' <summary>The VPN server: refuses a wrong password or an unpaid account, and otherwise holds the
     ''' session until the client's OpenVPN goes.</summary>
     Private Sub ServeVpn(ByVal client As TcpClient)
