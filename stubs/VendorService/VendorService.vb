@@ -75,13 +75,13 @@ Public Class Service
         accounts(username).IsPremium = premium
     End Sub
 
-    Public Function FindAccount(ByVal username As String) As Account
+    Private Function FindAccount(ByVal username As String) As Account
         Dim a As Account = Nothing
         accounts.TryGetValue(If(username, ""), a)
         Return a
     End Function
 
-    Public Function ReadRecords(ByVal file As String) As List(Of String())
+    Private Function ReadRecords(ByVal file As String) As List(Of String())
         Dim records As New List(Of String())
         For Each line As String In IO.File.ReadAllLines(Path.Combine(dataFolder, file))
             If line.Trim() <> "" AndAlso Not line.StartsWith("#") Then records.Add(line.Trim().Split("|"c))
@@ -198,7 +198,7 @@ Public Class Service
     End Function
 
     ''' <summary>The reply to one a= action, computed from the request and the data folder.</summary>
-    Public Function Answer(ByVal action As String, ByVal query As Specialized.NameValueCollection, ByVal remoteAddress As String) As String
+    Private Function Answer(ByVal action As String, ByVal query As Specialized.NameValueCollection, ByVal remoteAddress As String) As String
         Dim secure As Boolean = SessionServer IsNot Nothing
         Dim address As String = If(secure, SessionServer, remoteAddress)
         Dim account As Account = FindAccount(query("username"))
