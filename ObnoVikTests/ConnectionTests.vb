@@ -102,7 +102,9 @@ Public Class ConnectionTests
         Threading.Thread.Sleep(1000)
         Assert.True(File.Exists(marker))
 
-        modMain.SigDisconnect(True, False)
+        File.Delete("obnovik_error.log")
+        modMain.MainForm.ToolStripMenuItemDisconnect.PerformClick()
+        Assert.EndsWith(" :: Disconnecting, user action", File.ReadAllText("obnovik_error.log").TrimEnd())
         Assert.False(modMain.IsConnected)
         Assert.Equal("Connection is not secure", modMain.MainForm.KryptonLabelConnectionStatus.Text)
         Assert.True(running.WaitForExit(5000))

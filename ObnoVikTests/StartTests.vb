@@ -28,7 +28,12 @@ Public Class StartTests
         Assert.Equal(AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c), Directory.GetCurrentDirectory())
         Assert.False(modMain.MainForm.Visible)
         Assert.Equal("Connection is not secure", modMain.MainForm.NotifyIcon1.Text)
-        Assert.False(modMain.MainForm.QuickConnectToolStripMenuItem.Visible)
+        Assert.False(modMain.MainForm.QuickConnectToolStripMenuItem.Available)
+
+        Dim remembered As New ClientSettings("demo", "demo123")
+        Assert.True(modLoader.LoadingSequence())
+        Assert.True(modMain.MainForm.QuickConnectToolStripMenuItem.Available)
+        ClientSettings.Clear()
     End Sub
 
     <Fact>
