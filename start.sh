@@ -15,6 +15,8 @@ for stub in VendorService OpenVPN TapInstall; do
 done
 if ! (exec 3<>/dev/tcp/127.0.0.1/443) 2>/dev/null; then
   nohup mono standin/VendorService.exe > standin/service.log 2>&1 &
+  # The stand-in started here ends when the program ends.
+  trap "kill $!" EXIT
   sleep 2
 fi
 dotnet build 002_ObnoVik/src/ObnoVik.vbproj -nologo -v q -o "$install" >/dev/null
@@ -33,6 +35,6 @@ chmod +x "$install"/*.exe "$install"/openvpn/*/*.exe "$install"/openvpn/driver/*
 # folder; XmlDocument.Load reads "\proclist.xml" as a URI, which turns the backslash into a slash.
 data=${XDG_DATA_HOME:-$HOME/.local/share}
 mkdir -p "$data"
-[ -e "$data/proclist.xml" ] || ln -s "$data\\proclist.xml" "$data/proclist.xml"
+[ -L "$data/proclist.xml" ] || ln -s "$data\\proclist.xml" "$data/proclist.xml"
 cd "$install"
-exec mono "$program.exe" "$@"
+mono "$program.exe" "$@"

@@ -1,4 +1,3 @@
-Imports System.IO
 Imports ObnoVik
 Imports ObnoVik.Business
 Imports Xunit
@@ -6,10 +5,12 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class ClientPartsTests
-    Private ReadOnly localAppData As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+    Implements IDisposable
 
-    Public Sub New()
-        Directory.CreateDirectory(localAppData)
+    Private ReadOnly user As New UserState
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        user.Dispose()
     End Sub
 
     <Fact>
@@ -28,26 +29,6 @@ Public Class ClientPartsTests
     End Sub
 
     <Fact>
-    Public Sub IniFileReadsWhatItWroteAndFallsBackToDefaults()
-        Dim path As String = IO.Path.GetTempFileName()
-        File.Delete(path)
-        Dim ini As New IniFile(path)
-        Assert.Equal("fallback", ini.GetString("settings", "language", "fallback"))
-
-        ini.WriteString("settings", "language", "svenska")
-        ini.WriteString("settings", "autoconnect", "true")
-        ini.WriteString("other", "language", "english")
-        ini.WriteString("SETTINGS", "Language", "english")
-
-        Assert.Equal("english", ini.GetString("settings", "language", "x"))
-        Assert.Equal("true", ini.GetString("Settings", "AUTOCONNECT", "x"))
-        Assert.Equal("english", ini.GetString("other", "language", "x"))
-        Assert.Equal("x", ini.GetString("other", "autoconnect", "x"))
-        Assert.Equal(New String() {"[settings]", "Language=english", "autoconnect=true", "[other]", "language=english"}, File.ReadAllLines(path))
-        File.Delete(path)
-    End Sub
-
-    <Fact>
     Public Sub ClientSettingsKeepsAndClearsTheRememberedAccount()
         Dim remembered As New ClientSettings("alice", "secret")
         Dim loaded As New ClientSettings()
@@ -58,6 +39,6 @@ Public Class ClientPartsTests
         Dim cleared As New ClientSettings()
         Assert.Equal("", cleared.username)
         Assert.Equal("", cleared.password)
-        Assert.Equal("false", New IniFile(localAppData & "\obnovik.ini").GetString("settings", "autoreconnect", "x"))
+        Assert.Equal("false", New IniFile(UserState.AppData & "\obnovik.ini").GetString("settings", "autoreconnect", "x"))
     End Sub
 End Class

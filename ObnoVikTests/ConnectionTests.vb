@@ -31,8 +31,8 @@ Public Class ConnectionTests
     Implements IDisposable
 
     Private ReadOnly vendor As VendorServiceFixture
-    Private ReadOnly appData As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-    Private ReadOnly ini As IniFile
+    Private ReadOnly user As New UserState
+    Private ReadOnly ini As New IniFile(UserState.AppData & "\obnovik.ini")
 
     Public Sub New(ByVal vendor As VendorServiceFixture)
         Me.vendor = vendor
@@ -40,12 +40,7 @@ Public Class ConnectionTests
         LayStandIn("openvpn.exe", "openvpn\bin\openvpn.exe")
         LayStandIn("tapinstall.exe", "openvpn\driver\i386\tapinstall.exe")
         File.WriteAllText("tap0901.installed", "")
-        Directory.CreateDirectory(appData)
-        File.Delete(appData & "\proclist.xml")
-        ' XmlDocument.Load takes the client's "\proclist.xml" as a URI, which turns the backslash
-        ' into a folder separator; the link makes both names one file.
-        If Not File.Exists(appData & "/proclist.xml") Then Process.Start("ln", "-s """ & appData & "\proclist.xml"" """ & appData & "/proclist.xml""").WaitForExit()
-        ini = New IniFile(appData & "\obnovik.ini")
+        File.Delete(UserState.AppData & "\proclist.xml")
         ini.WriteString("settings", "first_connect", "false")
         ini.WriteString("settings", "autoreconnect", "false")
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
@@ -69,9 +64,8 @@ Public Class ConnectionTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         modMain.SigDisconnect(True, False)
-        vendor.Service.SetPremium("demo", False)
-        ClientSettings.Clear()
-        File.Delete(appData & "\proclist.xml")
+        vendor.Service.SetPremium("demo", 0)
+        user.Dispose()
     End Sub
 
     Private Function Connect(ByVal username As String, ByVal password As String) As List(Of String)
@@ -85,7 +79,7 @@ Public Class ConnectionTests
 
     <Fact>
     Public Sub PremiumAccountConnectsSecurelyAndDisconnectsWithTheConnectionGuard()
-        vendor.Service.SetPremium("demo", True)
+        vendor.Service.SetPremium("demo", 30)
         Dim marker As String = Path.Combine(Path.GetTempPath(), "obnovik-opened")
         File.Delete(marker)
         File.WriteAllText("open-on-connect.sh", "#!/bin/sh" & vbLf & "touch " & marker & vbLf)
@@ -111,8 +105,42 @@ Public Class ConnectionTests
     End Sub
 
     <Fact>
+    Public Sub HeartbeatDisconnectsOnceTheVpnServerHasEndedTheSession()
+        vendor.Service.SetPremium("demo", 30)
+        Connect("demo", "demo123")
+        Assert.True(modMain.MainForm.TimerHeartBeat.Enabled)
+        File.Delete("obnovik_error.log")
+        vendor.Service.EndSession()
+        Dim tick As Reflection.MethodInfo = GetType(frmNewLayout).GetMethod("TimerHeartBeat_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        tick.Invoke(modMain.MainForm, {modMain.MainForm.TimerHeartBeat, EventArgs.Empty})
+        Assert.False(modMain.IsConnected)
+        Assert.Contains(" :: Disconnecting client, determined unsecure by api", File.ReadAllText("obnovik_error.log"))
+    End Sub
+
+    <Fact>
+    Public Sub ConnectionResetReconnectsWithTheRememberedAccount()
+        vendor.Service.SetPremium("demo", 30)
+        ini.WriteString("settings", "autoreconnect", "true")
+        Dim remembered As New ClientSettings("demo", "demo123")
+        Connect("demo", "demo123")
+        vendor.Service.EndSession()
+        Assert.True(WaitFor(Function() Not modMain.IsConnected, 10))
+        Assert.True(WaitFor(Function() modMain.IsConnected, 40))
+        Assert.NotNull(VendorService.Service.SessionServer)
+    End Sub
+
+    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean), ByVal seconds As Integer) As Boolean
+        Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
+        Do Until condition() OrElse DateTime.Now > until
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(100)
+        Loop
+        Return condition()
+    End Function
+
+    <Fact>
     Public Sub WrongPasswordOfAPremiumAccountIsReported()
-        vendor.Service.SetPremium("demo", True)
+        vendor.Service.SetPremium("demo", 30)
         Assert.Equal(New String() {"MessageBoxForm"}, Connect("demo", "wrong").ToArray())
         Assert.False(modMain.IsConnected)
     End Sub
@@ -126,7 +154,7 @@ Public Class ConnectionTests
 
     <Fact>
     Public Sub MissingTapAdapterIsReinstalledAndTheConnectionGoesOn()
-        vendor.Service.SetPremium("demo", True)
+        vendor.Service.SetPremium("demo", 30)
         File.Delete("tap0901.installed")
         Connect("demo", "demo123")
         Assert.True(File.Exists("tap0901.installed"))

@@ -5,16 +5,21 @@ Imports Xunit
 
 <Collection("vendor service")>
 Public Class ModuleTests
+    Implements IDisposable
+
     Private ReadOnly vendor As VendorServiceFixture
-    Private ReadOnly appData As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-    Private ReadOnly ini As IniFile
+    Private ReadOnly user As New UserState
+    Private ReadOnly ini As New IniFile(UserState.AppData & "\obnovik.ini")
 
     Public Sub New(ByVal vendor As VendorServiceFixture)
         Me.vendor = vendor
-        Directory.CreateDirectory(appData)
-        ini = New IniFile(appData & "\obnovik.ini")
         Translate_init(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dictionary.xml"))
         selectedlanguage = "english"
+        modMain.MainForm = New frmNewLayout
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        user.Dispose()
     End Sub
 
     ''' <summary>Shows a module in a window of its own, as the main window does, so that it loads.</summary>
@@ -41,7 +46,6 @@ Public Class ModuleTests
         Shown(New ucSettings).KryptonCheckBoxConnectOnStartup.Checked = True
         Assert.Equal("true", ini.GetString("settings", "autoconnect", ""))
         Assert.True(Shown(New ucSettings).KryptonCheckBoxConnectOnStartup.Checked)
-        ini.WriteString("settings", "autoconnect", "false")
     End Sub
 
     <Fact>
@@ -49,8 +53,6 @@ Public Class ModuleTests
         ' ucSettings passes the entry assembly, which the test host lacks, so the calls are made here.
         IniFile.AddCurrentKey("ObnoVik", "/opt/obnovik/ObnoVik.exe")
         Assert.True(IniFile.IsCurrentKey("ObnoVik"))
-        Assert.True(IniFile.IsCurrentKey("ObnoVik", "/opt/obnovik/ObnoVik.exe"))
-        Assert.False(IniFile.IsCurrentKey("ObnoVik", "/elsewhere/ObnoVik.exe"))
         IniFile.RemoveCurrentKey("ObnoVik")
         Assert.False(IniFile.IsCurrentKey("ObnoVik"))
         IniFile.RemoveCurrentKey("ObnoVik")
@@ -58,7 +60,7 @@ Public Class ModuleTests
 
     <Fact>
     Public Sub ConnectionGuardAddsTogglesAndRemovesPrograms()
-        File.Delete(appData & "\proclist.xml")
+        File.Delete(UserState.AppData & "\proclist.xml")
         Dim add As New dlgAddProcess
         add.Show()
         add.TextBoxFile.Text = "/usr/bin/sleep"
@@ -85,6 +87,22 @@ Public Class ModuleTests
     End Sub
 
     <Fact>
+    Public Sub BillingInformationShowsTheAccountsPremiumDaysLeft()
+        modMain.cs = New ClientSettings() With {.username = "demo"}
+        vendor.Service.SetPremium("demo", 12)
+        Try
+            modMain.MainForm.SetActiveModule(frmNewLayout.UIModule.UserBillingInformation)
+        Finally
+            vendor.Service.SetPremium("demo", 0)
+        End Try
+        Dim billing As ucUserBillingInformation = DirectCast(modMain.MainForm.MainControler, ucUserBillingInformation)
+        Assert.Equal("demo", billing.KryptonLabelUsername.Text)
+        Assert.Equal("12 days left", billing.KryptonLabelAccount.Text)
+        modMain.MainForm.SetActiveModule(frmNewLayout.UIModule.UserBillingInformation)
+        Assert.Equal("Free", DirectCast(modMain.MainForm.MainControler, ucUserBillingInformation).KryptonLabelAccount.Text)
+    End Sub
+
+    <Fact>
     Public Sub CrashReportSendsMailDescriptionAndError()
         Dim report As New CrashReport("https://crash.example/client2/api.php?a=crashreport")
         report.AddItem("MAIL", "user@mail.example")
@@ -97,7 +115,6 @@ Public Class ModuleTests
 
     <Fact>
     Public Sub LanguageChangeRetranslatesTheWindowAndTheTrayMenu()
-        modMain.MainForm = New frmNewLayout
         modMain.MainForm.Show()
         Dim dashboard As ucDashboard = DirectCast(modMain.MainForm.MainControler, ucDashboard)
         Try

@@ -6,14 +6,20 @@ Imports Xunit
 
 <Collection("vendor service")>
 Public Class StartTests
+    Implements IDisposable
+
     Private ReadOnly vendor As VendorServiceFixture
-    Private ReadOnly ini As New IniFile(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\obnovik.ini")
+    Private ReadOnly user As New UserState
+    Private ReadOnly ini As New IniFile(UserState.AppData & "\obnovik.ini")
 
     Public Sub New(ByVal vendor As VendorServiceFixture)
         Me.vendor = vendor
-        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData))
         Translate_init(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dictionary.xml"))
         selectedlanguage = "english"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        user.Dispose()
     End Sub
 
     <Fact>
@@ -33,7 +39,6 @@ Public Class StartTests
         Dim remembered As New ClientSettings("demo", "demo123")
         Assert.True(modLoader.LoadingSequence())
         Assert.True(modMain.MainForm.QuickConnectToolStripMenuItem.Available)
-        ClientSettings.Clear()
     End Sub
 
     <Fact>
@@ -57,7 +62,6 @@ Public Class StartTests
         Assert.Equal(DialogResult.Yes, quit.DialogResult)
         Assert.Equal("true", ini.GetString("settings", "fast_application_exit", ""))
         Assert.Equal(DialogResult.Yes, New dlgSigEnd().ShowDialog())
-        ini.WriteString("settings", "fast_application_exit", "false")
     End Sub
 
     <Fact>

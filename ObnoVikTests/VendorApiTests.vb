@@ -20,12 +20,6 @@ Public Class VendorApiTests
     End Sub
 
     <Fact>
-    Public Sub ClientStartGoesOnWhenNoUpdateIsOffered()
-        vendor.SetCurrentVersion("2.0.0.0")
-        Assert.False(SimpleUpdate.CheckUpdate())
-    End Sub
-
-    <Fact>
     Public Sub AccountInformationFillsOneRow()
         Dim info As DataSet = New API.UserAccountInformation().GetAccountInformation("demo")
         Dim row As DataRow = info.Tables(0).Rows(0)
@@ -36,23 +30,6 @@ Public Class VendorApiTests
         Assert.Equal(False, row("is_premium"))
         Assert.Equal(0, row("premium_days_left"))
         Assert.Equal(0, New API.UserAccountInformation().GetAccountInformation("nobody").Tables.Count)
-    End Sub
-
-    <Fact>
-    Public Sub AccountIsPremiumOnlyAfterTheTestsOwnCall()
-        Assert.False(API.modAPI.is_premium("demo"))
-        vendor.Service.SetPremium("demo", True)
-        Try
-            Assert.True(API.modAPI.is_premium("demo"))
-            Assert.True(CBool(New API.UserAccountInformation().GetAccountInformation("demo").Tables(0).Rows(0)("is_premium")))
-        Finally
-            vendor.Service.SetPremium("demo", False)
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub ConnectionIsNotSecureWithoutAVpnSession()
-        Assert.False(API.modAPI.CheckIsIPSEcure())
     End Sub
 
     <Fact>

@@ -224,6 +224,8 @@ Module modMain
         VPN.WorkerCheckIfInitialized(username, password)
 
         If ProcThread.IsAlive Then
+            ' One log watcher at a time: a connect nested in the worker (TAP reinstall) started one already.
+            If LogCheckThread IsNot Nothing AndAlso LogCheckThread IsNot Thread.CurrentThread Then LogCheckThread.Abort()
             LogCheckThread = New Thread(AddressOf CheckForErrors)
             ' The error watcher starts only if the worker is still running by now; if OpenVPN
             ' already exited, no watcher is started for this attempt.
@@ -270,6 +272,8 @@ Module modMain
 
         Try
             ProcThread.Abort()
+            ' The log watcher of this connection ends with it, unless it is the one reporting the drop.
+            If LogCheckThread IsNot Thread.CurrentThread Then LogCheckThread.Abort()
         Catch
         End Try
 

@@ -25,17 +25,14 @@ Namespace ComponentFactory.Krypton.Toolkit
     End Enum
 
     Public Enum PaletteMode
-        [Global]
         Custom
     End Enum
 
     Public Enum InputControlStyle
-        Standalone
         Custom1
     End Enum
 
     Public Enum HeaderStyle
-        Primary
         Secondary
     End Enum
 

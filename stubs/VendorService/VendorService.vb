@@ -4,7 +4,7 @@
 ' It is also the VPN servers of servers.txt, for the OpenVPN stand-in: it checks each login against
 ' the accounts and holds the session that heartbeat and check_ip report.
 ' It is a sign-in and billing service: every account answers is_premium false, and only a test's
-' own call to Service.SetPremium, in the test's process, makes one premium.
+' own call to Service.SetPremium, in the test's process, gives one premium days left.
 Imports System.IO
 Imports System.Net
 Imports System.Net.Security
@@ -23,7 +23,13 @@ Public Class Account
     Public CreatedDate As String
     Public Newsletter As Boolean
     Public NewTacAccepted As Boolean
-    Public IsPremium As Boolean
+    Public PremiumDaysLeft As Integer
+
+    Public ReadOnly Property IsPremium As Boolean
+        Get
+            Return PremiumDaysLeft > 0
+        End Get
+    End Property
 End Class
 
 Public Class Service
@@ -70,9 +76,15 @@ Public Class Service
         Next
     End Sub
 
-    ''' <summary>Marks an account premium. Only a test calls this; no request can.</summary>
-    Public Sub SetPremium(ByVal username As String, ByVal premium As Boolean)
-        accounts(username).IsPremium = premium
+    ''' <summary>Gives an account premium days left (0: unpaid). Only a test calls this; no request can.</summary>
+    Public Sub SetPremium(ByVal username As String, ByVal daysLeft As Integer)
+        accounts(username).PremiumDaysLeft = daysLeft
+    End Sub
+
+    ''' <summary>The VPN server ends the open session, as it does when it drops a client.</summary>
+    Public Sub EndSession()
+        SessionServer = Nothing
+        sessionClient.Close()
     End Sub
 
     Private Function FindAccount(ByVal username As String) As Account
@@ -218,7 +230,7 @@ Public Class Service
                 Return "<response><account><userid>" & account.UserId & "</userid><username>" & Global.System.Security.SecurityElement.Escape(account.Username) &
                     "</username><email>" & Global.System.Security.SecurityElement.Escape(account.Email) & "</email><created_date>" & account.CreatedDate &
                     "</created_date><newsletter>" & LCase(account.Newsletter.ToString()) & "</newsletter><is_premium>" & LCase(account.IsPremium.ToString()) &
-                    "</is_premium><premium_days_left>" & If(account.IsPremium, 30, 0) & "</premium_days_left><new_tac>" &
+                    "</is_premium><premium_days_left>" & account.PremiumDaysLeft & "</premium_days_left><new_tac>" &
                     LCase(account.NewTacAccepted.ToString()) & "</new_tac></account></response>"
             Case "AgreeNewTac"
                 If account IsNot Nothing Then account.NewTacAccepted = True

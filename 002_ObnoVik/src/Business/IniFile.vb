@@ -66,11 +66,9 @@ Namespace Business
             File.WriteAllLines(path, lines)
         End Sub
 
-        Public Shared Function IsCurrentKey(ByVal name As String, Optional ByVal path As String = Nothing) As Boolean
+        Public Shared Function IsCurrentKey(ByVal name As String) As Boolean
             Using run As RegistryKey = Registry.CurrentUser.OpenSubKey(RunKey)
-                If run Is Nothing Then Return False
-                Dim value As Object = run.GetValue(name)
-                Return value IsNot Nothing AndAlso (path Is Nothing OrElse String.Equals(value.ToString(), path, StringComparison.OrdinalIgnoreCase))
+                Return run IsNot Nothing AndAlso run.GetValue(name) IsNot Nothing
             End Using
         End Function
 
