@@ -10,13 +10,20 @@ program=${1:-ObnoVik}
 shift || true
 install=${OBNOVIK_INSTALL:-$PWD/install}
 bash stubs/VendorService/setup.sh
+running() {
+  for p in $(pgrep -f 'ObnoVik(\.Updater)?\.exe'); do
+    [ "/proc/$p/cwd" -ef "$install" ] && return
+  done
+  return 1
+}
 for stub in VendorService OpenVPN TapInstall; do
   dotnet build stubs/$stub/$stub.vbproj -nologo -v q -o "$PWD/standin" >/dev/null
 done
 if ! (exec 3<>/dev/tcp/127.0.0.1/443) 2>/dev/null; then
   nohup mono standin/VendorService.exe > standin/service.log 2>&1 &
-  # The stand-in started here ends when the program ends.
-  trap "kill $!" EXIT
+  # The client starts the updater to update and the updater's Exit starts the client: the stand-in
+  # started here ends when the last of the programs that run from the install folder has ended.
+  trap "while running; do sleep 1; done; kill $!" EXIT
   sleep 2
 fi
 dotnet build 002_ObnoVik/src/ObnoVik.vbproj -nologo -v q -o "$install" >/dev/null
