@@ -28,14 +28,10 @@ End Class
 
 <Collection("vendor service")>
 Public Class ConnectionTests
-    Implements IDisposable
-
-    Private ReadOnly vendor As VendorServiceFixture
-    Private ReadOnly user As New UserState
-    Private ReadOnly ini As New IniFile(UserState.AppData & "\obnovik.ini")
+    Inherits VendorServiceTests
 
     Public Sub New(ByVal vendor As VendorServiceFixture)
-        Me.vendor = vendor
+        MyBase.New(vendor)
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         LayStandIn("openvpn.exe", "openvpn\bin\openvpn.exe")
         LayStandIn("tapinstall.exe", "openvpn\driver\i386\tapinstall.exe")
@@ -62,10 +58,10 @@ Public Class ConnectionTests
         Process.Start("ln", "-s " & unixName & " '" & windowsName & "'").WaitForExit()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         modMain.SigDisconnect(True, False)
         vendor.Service.SetPremium("demo", 0)
-        user.Dispose()
+        MyBase.Dispose()
     End Sub
 
     Private Function Connect(ByVal username As String, ByVal password As String) As List(Of String)

@@ -6,20 +6,12 @@ Imports Xunit
 
 <Collection("vendor service")>
 Public Class StartTests
-    Implements IDisposable
-
-    Private ReadOnly vendor As VendorServiceFixture
-    Private ReadOnly user As New UserState
-    Private ReadOnly ini As New IniFile(UserState.AppData & "\obnovik.ini")
+    Inherits VendorServiceTests
 
     Public Sub New(ByVal vendor As VendorServiceFixture)
-        Me.vendor = vendor
+        MyBase.New(vendor)
         Translate_init(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dictionary.xml"))
         selectedlanguage = "english"
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        user.Dispose()
     End Sub
 
     <Fact>

@@ -33,3 +33,20 @@ End Class
 Public Class VendorServiceCollection
     Implements ICollectionFixture(Of VendorServiceFixture)
 End Class
+
+''' <summary>A test class that runs against the vendor service stand-in and puts the user's files and registry back after each test.</summary>
+Public MustInherit Class VendorServiceTests
+    Implements IDisposable
+
+    Protected ReadOnly vendor As VendorServiceFixture
+    Private ReadOnly user As New UserState
+    Protected ReadOnly ini As New ObnoVik.Business.IniFile(UserState.AppData & "\obnovik.ini")
+
+    Protected Sub New(ByVal vendor As VendorServiceFixture)
+        Me.vendor = vendor
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        user.Dispose()
+    End Sub
+End Class
