@@ -114,13 +114,45 @@ Public Class ConnectionTests
     End Sub
 
     <Fact>
+    Public Sub HeartbeatOffersTheNewVersionOnceWhileItsPromptIsOpen()
+        vendor.Service.SetPremium("demo", 30)
+        Connect("demo", "demo123")
+        vendor.SetCurrentVersion("99.0.0.0")
+        ' The heartbeat timer goes on ticking while the prompt is open.
+        modMain.MainForm.TimerHeartBeat.Interval = 100
+        Dim tick As Reflection.MethodInfo = GetType(frmNewLayout).GetMethod("TimerHeartBeat_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            Using closer As New DialogCloser
+                tick.Invoke(modMain.MainForm, {modMain.MainForm.TimerHeartBeat, EventArgs.Empty})
+                Assert.Equal(New String() {"MessageBoxForm"}, closer.Closed.ToArray())
+            End Using
+        Finally
+            vendor.SetCurrentVersion("2.0.0.0")
+            modMain.HasAskedForUpdate = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OpenVpnEndingLeavesTheSecureState()
+        vendor.Service.SetPremium("demo", 30)
+        Connect("demo", "demo123")
+        modMain.VPN.Proc.Kill()
+        Assert.True(WaitFor(Function() Not modMain.IsConnected, 10))
+        Assert.Equal("Connection is not secure", modMain.MainForm.KryptonLabelConnectionStatus.Text)
+    End Sub
+
+    <Fact>
     Public Sub ConnectionResetReconnectsWithTheRememberedAccount()
         vendor.Service.SetPremium("demo", 30)
         ini.WriteString("settings", "autoreconnect", "true")
         Dim remembered As New ClientSettings("demo", "demo123")
         Connect("demo", "demo123")
-        vendor.Service.EndSession()
-        Assert.True(WaitFor(Function() Not modMain.IsConnected, 10))
+        ' The computer is offline when the connection drops and for the first check of the network.
+        Offline(Sub()
+                    vendor.Service.EndSession()
+                    Assert.True(WaitFor(Function() Not modMain.IsConnected, 10))
+                    WaitFor(Function() False, 5)
+                End Sub)
         Assert.True(WaitFor(Function() modMain.IsConnected, 40))
         Assert.NotNull(VendorService.Service.SessionServer)
     End Sub

@@ -30,6 +30,8 @@ Public Class ModuleTests
         Assert.True(DirectCast(Shown(New ucCountrySelection2).Controls.Find("KryptonRadioButtonDK", True)(0), RadioButton).Checked)
         Dim dashboard As ucDashboard = Shown(New ucDashboard)
         Assert.Equal("Denmark - Copenhagen", dashboard.KryptonComboBoxCountrySelection.Items(dashboard.KryptonComboBoxCountrySelection.SelectedIndex))
+        DirectCast(Shown(New ucCountrySelection).Controls.Find("KryptonRadioButtonDE", True)(0), RadioButton).PerformClick()
+        Assert.Equal("DE", ini.GetString("settings", "selected_country", ""))
     End Sub
 
     <Fact>
@@ -103,6 +105,11 @@ Public Class ModuleTests
         report.Post()
         Dim received As String = File.ReadAllText(Path.Combine(vendor.DataFolder, "crashreports.log"))
         Assert.Contains("MAIL: user@mail.example" & vbLf & "DESCRIPTION: Clicked connect" & vbLf & "ERROR: Index was outside the bounds & more", received)
+
+        Dim addressed As New CrashReport("https://crash.example/client2/api.php?a=crashreport&MAIL=support@mail.example")
+        addressed.AddItem("ERROR", "Timeout")
+        addressed.Post()
+        Assert.Contains("MAIL: support@mail.example" & vbLf & "DESCRIPTION: " & vbLf & "ERROR: Timeout", File.ReadAllText(Path.Combine(vendor.DataFolder, "crashreports.log")))
     End Sub
 
     <Fact>

@@ -31,6 +31,10 @@ Public Class StartTests
         Dim remembered As New ClientSettings("demo", "demo123")
         Assert.True(modLoader.LoadingSequence())
         Assert.True(modMain.MainForm.QuickConnectToolStripMenuItem.Available)
+
+        ini.WriteString("settings", "autoconnect", "true")
+        Offline(Sub() Assert.True(modLoader.LoadingSequence()))
+        Assert.False(modMain.IsConnected)
     End Sub
 
     <Fact>
@@ -67,6 +71,7 @@ Public Class StartTests
         Dim update As Reflection.MethodInfo = updater.GetType().GetMethod("BeginUpdateCheck", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Try
             Directory.SetCurrentDirectory(folder)
+            File.WriteAllText(list, shipped & vbCrLf)
             updater.Show()
             update.Invoke(updater, Nothing)
             Assert.Equal("ObnoVik is now updated", updater.KryptonLabelStatus.Text)

@@ -49,4 +49,15 @@ Public MustInherit Class VendorServiceTests
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         user.Dispose()
     End Sub
+
+    ''' <summary>Runs the action while ping.sunet.se does not resolve, as when the computer is offline.</summary>
+    Protected Shared Sub Offline(ByVal action As Action)
+        Dim hosts As String = File.ReadAllText("/etc/hosts")
+        File.WriteAllText("/etc/hosts", String.Join(vbLf, hosts.Split(CChar(vbLf)).Where(Function(line) Not line.EndsWith(" ping.sunet.se"))))
+        Try
+            action()
+        Finally
+            File.WriteAllText("/etc/hosts", hosts)
+        End Try
+    End Sub
 End Class

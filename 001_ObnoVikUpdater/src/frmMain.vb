@@ -73,6 +73,7 @@ Public Class frmMain
                     SetControlPropertyValue(ProgressBar1, "maximum", Split(text, vbCrLf).Count() + 1)
                     SetControlPropertyValue(ProgressBar1, "value", 1)
                     For Each i As String In Split(text, vbCrLf)
+                        If i = "" Then Continue For
                         Dim filename As String = Split(i, "|")(0)
                         Dim downloadurl As String = Split(i, "|")(1)
                         SetControlPropertyValue(KryptonLabelStatus, "text", "Downloading " & downloadurl & "...")

@@ -133,14 +133,14 @@ Public Class ClientSettings
     Private Shared Function GetKey() As RegistryKey
         Dim regkey As RegistryKey
 
-        regkey = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-        regkey = regkey.OpenSubKey("ObnoVik", True)
+        Dim software As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
+        regkey = software.OpenSubKey("ObnoVik", True)
 
         If regkey Is Nothing Then
-            regkey = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-            regkey.CreateSubKey("ObnoVik")
-            regkey = regkey.OpenSubKey("ObnoVik", True)
+            software.CreateSubKey("ObnoVik").Close()
+            regkey = software.OpenSubKey("ObnoVik", True)
         End If
+        software.Close()
         Return regkey
     End Function
 End Class

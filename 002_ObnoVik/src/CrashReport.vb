@@ -16,14 +16,14 @@ Class CrashReport
     End Sub
     Public Sub Post()
         Dim retstr As String = _
-       "https://crash.example/client2/api.php?a=crashreport" & postData
+       Me.url & postData
 
-        Dim client As WebClient = New WebClient
-        client.Proxy = Nothing
+        Using client As WebClient = New WebClient
+            client.Proxy = Nothing
 
-        ' Download the resource.
-        Dim strm As Stream = client.OpenRead(retstr)
-        strm.Close()
-        client.Dispose()
+            ' Download the resource.
+            Dim strm As Stream = client.OpenRead(retstr)
+            strm.Close()
+        End Using
     End Sub
 End Class

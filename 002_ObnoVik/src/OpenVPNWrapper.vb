@@ -74,11 +74,11 @@ Public Class OpenVPNWrapper
         psi.RedirectStandardInput = True
         psi.RedirectStandardError = True
         psi.UseShellExecute = False
-        Proc.EnableRaisingEvents = True
-        AddHandler Proc.Exited, AddressOf ProcessExited
 
         ' Start the process
         Proc = System.Diagnostics.Process.Start(psi)
+        Proc.EnableRaisingEvents = True
+        AddHandler Proc.Exited, AddressOf ProcessExited
 
         ' This gives OpenVPN time to start and prompt for credentials before anything is
         ' written to its input.
@@ -134,9 +134,9 @@ Public Class OpenVPNWrapper
     Private Sub ReadHostsFile(ByVal username As String, ByVal country As String, ByVal UsesBypassFirewall As Boolean)
         hosts = New ArrayList()
         Dim iUsesBypassFirewall As Integer = IIf(UsesBypassFirewall, 1, 0)
-        ' The whole server list comes from one request; the username and country go into the
-        ' query string unchanged.
-        Dim xml As XmlTextReader = New XmlTextReader("https://api.service.example/client2/api.php?a=serverlist_country&username=" & username & "&prefered_country=" & country & "&bypass_firewall=" & iUsesBypassFirewall.ToString)
+        ' The whole server list comes from one request; the username goes into the query string
+        ' URL-encoded, the country unchanged.
+        Dim xml As XmlTextReader = New XmlTextReader("https://api.service.example/client2/api.php?a=serverlist_country&username=" & System.Web.HttpUtility.UrlEncode(username) & "&prefered_country=" & country & "&bypass_firewall=" & iUsesBypassFirewall.ToString)
         xml.DtdProcessing = DtdProcessing.Ignore
         xml.WhitespaceHandling = WhitespaceHandling.None
         ' These two reads move past the start of the document to the root element, so the loop
@@ -224,6 +224,7 @@ Public Class OpenVPNWrapper
 
                 ' Fetch all data from the logfile
                 loghtml = sr.ReadToEnd
+                sr.Close()
 
                 ' Get the last row in the log-file, exit if the connection has been initilized
                 Dim a() As String = Split(loghtml, vbCrLf)
@@ -305,14 +306,15 @@ Public Class OpenVPNWrapper
                     ' Reinstall TAP drivers
                     modMain.SigMsg(modTranslate.Translate("Could not find TAP driver, installing and reconnecting") & "...")
                     modMain.ReinstallTAPDrivers()
+
+                    ' Close all instances of OpenVPN
+                    modMain.CloseAllInstancesOfOpenVPN()
+
                     modMain.SigConnect(username, password)
 
                     sr.Close()
                     LogStream.Close()
                     LogStream.Dispose()
-
-                    ' Close all instances of OpenVPN
-                    modMain.CloseAllInstancesOfOpenVPN()
                     Exit While
                 ElseIf loghtml.Contains("All TAP-Win32 adapters on this system are currently in use.") = True Then
                     modMain.SigMsg(modTranslate.Translate("The TAP driver is busy, trying to reinstall") & "...")

@@ -36,25 +36,31 @@ Public Class SimpleUpdate
         reader = New StreamReader(stream)
         xmlText = ""
         xmlText = reader.ReadToEnd
+        reader.Close()
+        client.Dispose()
 
         doc = New XmlDocument
         doc.XmlResolver = Nothing
-        doc.LoadXml(xmlText)
-        thisNode = doc.SelectSingleNode("/xmlresponse")
+        Try
+            doc.LoadXml(xmlText)
+            thisNode = doc.SelectSingleNode("/xmlresponse")
 
-        ' Parse a new xml request, and populate the class with the correct data
-        For Each tmpNode In thisNode.ChildNodes
-            ' Each child's element name is its type and its name attribute is the key. For
-            ' example, a bool element named is_current holding false marks the version as
-            ' outdated.
-            Dim name As String = tmpNode.Attributes("name").Value
-            Dim value As String = tmpNode.InnerText
-            Dim type As String = tmpNode.LocalName
+            ' Parse a new xml request, and populate the class with the correct data
+            For Each tmpNode In thisNode.ChildNodes
+                ' Each child's element name is its type and its name attribute is the key. For
+                ' example, a bool element named is_current holding false marks the version as
+                ' outdated.
+                Dim name As String = tmpNode.Attributes("name").Value
+                Dim value As String = tmpNode.InnerText
+                Dim type As String = tmpNode.LocalName
 
-            If name = "is_current" AndAlso type = "bool" AndAlso value = "false" Then isCurrent = False
-            If name = "changelog" AndAlso type = "string" Then changeLog = value
+                If name = "is_current" AndAlso type = "bool" AndAlso value = "false" Then isCurrent = False
+                If name = "changelog" AndAlso type = "string" Then changeLog = value
 
-        Next
+            Next
+        Catch ex As Exception
+            Return False
+        End Try
 
         ' Declining sets HasAskedForUpdate, so the prompt is not shown again while the
         ' application runs.

@@ -34,6 +34,7 @@ Public Class dlgCrashReport
             Application.Exit()
         Catch _Err As Exception
             MsgBox("Kunde inte starta om, stänger ner...", MsgBoxStyle.Critical)
+            Application.Exit()
         End Try
     End Sub
     Private Sub SendReport()

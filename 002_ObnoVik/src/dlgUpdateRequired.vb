@@ -37,6 +37,8 @@ Public Class dlgUpdateRequired
         Try
             Dim Proc As Process = Process.Start(pi)
         Catch err As Win32Exception
+            ButtonInstall.Enabled = True
+            ButtonCancel.Enabled = True
             Return
         End Try
 
@@ -64,6 +66,9 @@ Public Class dlgUpdateRequired
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         If _DownloadCompleted = True Then
             DownloadCompleted()
+        Else
+            ButtonInstall.Enabled = True
+            ButtonCancel.Enabled = True
         End If
     End Sub
 

@@ -236,6 +236,7 @@ Public Class frmNewLayout
         Dim backgroundImageContentReader As New StreamReader(backgroundSplitterStream)
         Dim backgroundImageContent As String = ""
         backgroundImageContent = backgroundImageContentReader.ReadToEnd()
+        backgroundImageContentReader.Close()
 
         ' Return contents
         Return backgroundImageContent
@@ -290,9 +291,10 @@ Public Class frmNewLayout
         Next
 
         If Not LatestVersion Then
-            ' HasAskedForUpdate is set only on Cancel, so declining stops further prompts, while
-            ' the Ok path leaves the application.
+            ' HasAskedForUpdate is set before the prompt, so ticks while it is open and after
+            ' declining ask no more, while the Ok path leaves the application.
             If Not HasAskedForUpdate Then
+                HasAskedForUpdate = True
                 Select Case MsgBox(Translate("A new version is available, press Ok to proceed to update software") & ".", MsgBoxStyle.OkCancel, "New version available")
                     ' The order is disconnect, start the updater without waiting for it, then
                     ' exit. Application.Exit raises FormClosing with a non-user reason, so SigEnd

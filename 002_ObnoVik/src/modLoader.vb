@@ -94,7 +94,7 @@ Module modLoader
         Else
             ' Only the exact, case-sensitive text "true" in the ini turns on auto-connect.
             If IIf(autoconnect = "true", True, False) Then
-                If cs.username = String.Empty And cs.password = String.Empty Then
+                If cs.username = String.Empty Or cs.password = String.Empty Then
                     MainForm.Show()
                 Else
                     ' On Windows NT 6.0 the connection is made without the reachability check.
@@ -110,7 +110,7 @@ Module modLoader
                                 Else
                                     sigMsg(Translate("Could not connect automatically, verify the computers connection to the internet"))
                                 End If
-                            Catch ex As InvalidOperationException
+                            Catch ex As Exception When TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is Net.NetworkInformation.PingException OrElse TypeOf ex Is Net.Sockets.SocketException
                                 sigMsg(Translate("Could not connect automatically, verify the computers connection to the internet"))
                             End Try
                         Else

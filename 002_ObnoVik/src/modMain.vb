@@ -336,7 +336,6 @@ Module modMain
                             End If
                         Catch ex As Exception
                             SigMsg(modTranslate.Translate("Your computer does not appear to be connected to the internet. Please verify your connection and try again, or contact your systems administrator"))
-                            Exit Sub
                         End Try
                     Else
                         netcheck = True
@@ -353,8 +352,8 @@ Module modMain
                     Try
                         ClientSettings.Clear()
                     Catch ex As Exception
-                        SigMsg(modTranslate.Translate("Could not reconnect, usename and password not saved") & "...")
                     End Try
+                    SigMsg(modTranslate.Translate("Could not reconnect, usename and password not saved") & "...")
                 Else
                     SigMsg(modTranslate.Translate("Reconnecting") & "...")
                     Application.DoEvents()
@@ -367,9 +366,7 @@ Module modMain
                         End If
                     End If
 
-                    ' Nothing in this module resets the counter after a successful connect, so the
-                    ' ten attempts add up over every drop until the limit is hit and it returns to
-                    ' 0.
+                    ' A secure connect resets the counter, so each drop gets up to ten attempts.
                     If ReconnectionTryCount < 10 Then
                         ReconnectionTryCount += 1
                         ' Reconnecting re-enters SigConnect from inside SigDisconnect, so every
@@ -414,6 +411,7 @@ Module modMain
         Dim localAppData As String = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
 
         IsReconnecting = False
+        ReconnectionTryCount = 0
 
         If Not MainForm Is Nothing Then
 
@@ -503,7 +501,7 @@ Module modMain
             If action = 1 Then
                 MainForm.Show()
                 MainForm.SetActiveModule(frmNewLayout.UIModule.Dashboard)
-                CType(MainForm.MainControler(), ucMainUsernamePassword).TextBoxUsername.Focus()
+                CType(MainForm.MainControler(), ucDashboard).KryptonTextBoxUsername.Focus()
             End If
             SigMsg(description)
         End If

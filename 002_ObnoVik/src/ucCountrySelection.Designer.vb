@@ -51,6 +51,17 @@ Partial Class ucCountrySelection
         Me.KryptonGroupBoxCountrySelection.Values.Heading = "Country selection"
         Me.KryptonGroupBoxCountrySelection.Values.Image = My.Resources.Resources.ico_globe
         '
+        'KryptonGroupBoxCountrySelection.Panel
+        '
+        Me.KryptonGroupBoxCountrySelection.Panel.Controls.Add(Me.KryptonRadioButtonXX)
+        Me.KryptonGroupBoxCountrySelection.Panel.Controls.Add(Me.KryptonRadioButtonNL)
+        Me.KryptonGroupBoxCountrySelection.Panel.Controls.Add(Me.KryptonRadioButtonUK)
+        Me.KryptonGroupBoxCountrySelection.Panel.Controls.Add(Me.KryptonRadioButtonCH)
+        Me.KryptonGroupBoxCountrySelection.Panel.Controls.Add(Me.KryptonRadioButtonUS)
+        Me.KryptonGroupBoxCountrySelection.Panel.Controls.Add(Me.KryptonRadioButtonFR)
+        Me.KryptonGroupBoxCountrySelection.Panel.Controls.Add(Me.KryptonRadioButtonDE)
+        Me.KryptonGroupBoxCountrySelection.Panel.Controls.Add(Me.KryptonRadioButtonSE)
+        '
         'KryptonRadioButtonXX
         '
         Me.KryptonRadioButtonXX.Dock = System.Windows.Forms.DockStyle.Top
@@ -142,6 +153,10 @@ Partial Class ucCountrySelection
         Me.KryptonGroupBoxDescription.TabIndex = 34
         Me.KryptonGroupBoxDescription.Values.Heading = "Information"
         Me.KryptonGroupBoxDescription.Values.Image = My.Resources.Resources.help
+        '
+        'KryptonGroupBoxDescription.Panel
+        '
+        Me.KryptonGroupBoxDescription.Panel.Controls.Add(Me.KryptonLabelInformationContents)
         '
         'KryptonLabelInformationContents
         '

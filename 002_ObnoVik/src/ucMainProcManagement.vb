@@ -66,6 +66,7 @@ Public Class ucMainProcManagement
     Private Sub KryptonButtonAddProgram_Click(sender As System.Object, e As System.EventArgs) Handles KryptonButtonAddProgram.Click
         Dim f As New dlgAddProcess
         Dim d As DialogResult = f.ShowDialog(Me)
+        f.Dispose()
         ' Refreshed whatever the dialog returned, so cancelling also reloads the list.
         PopulateControls(ListViewProcesses)
     End Sub

@@ -32,12 +32,13 @@ Public Class ucMainRouting
         Dim sr As StreamReader
         sr = proc.StandardOutput
         Dim str As String = sr.ReadToEnd
+        proc.Dispose()
 
         'Fix swedish characters
         str = str.Replace("„", "ä")
         str = str.Replace("†", "å")
-        ' A multiline TextBox breaks lines only on CR LF.
-        str = str.Replace(vbLf, vbCrLf)
+        ' A multiline TextBox breaks lines only on CR LF; lines that already end in CR LF stay so.
+        str = str.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
 
         'Write to the textbox output
         TextBox1.Text = str

@@ -28,6 +28,7 @@ Module modAPI
         Dim reader As StreamReader = New StreamReader(stream) 'Get stringstream
         Dim data As String = "" 'filled string from reader
         data = reader.ReadToEnd 'dump the reader data into the string
+        reader.Close()
 
         Dim xmldoc = New XmlDocument() 'xmldoc var
         ' With no resolver, the loaded reply cannot pull in external DTDs or entities.
@@ -64,7 +65,7 @@ Module modAPI
         asmbly = System.Diagnostics.FileVersionInfo.GetVersionInfo(Application.ExecutablePath)
 
         Dim url As String = "https://api.vpnclient.example/client2/api.php?a=check_ip"
-        Dim triwhatever As String = "http://mirror.vpnclient.example/client/api.php?a=check_ip"
+        Dim triwhatever As String = "https://mirror.vpnclient.example/client/api.php?a=check_ip"
         Dim webClient As New WebClient
         webClient.Proxy = Nothing
         Dim stream As Stream
@@ -89,6 +90,7 @@ Module modAPI
         Dim reader As StreamReader = New StreamReader(stream) 'Get stringstream
         Dim data As String = "" 'filled string from reader
         data = reader.ReadToEnd 'dump the reader data into the string
+        reader.Close()
 
         Dim xmldoc = New XmlDocument() 'xmldoc var
         xmldoc.XmlResolver = Nothing
