@@ -64,6 +64,11 @@ Public Class ConnectionTests
         MyBase.Dispose()
     End Sub
 
+    ''' <summary>Runs one tick of the main window's heartbeat timer, as the timer does.</summary>
+    Private Shared Sub TickHeartbeat()
+        GetType(frmNewLayout).GetMethod("TimerHeartBeat_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(modMain.MainForm, {modMain.MainForm.TimerHeartBeat, EventArgs.Empty})
+    End Sub
+
     Private Function Connect(ByVal username As String, ByVal password As String) As List(Of String)
         modMain.cs.username = username
         modMain.cs.password = password
@@ -107,8 +112,7 @@ Public Class ConnectionTests
         Assert.True(modMain.MainForm.TimerHeartBeat.Enabled)
         File.Delete("obnovik_error.log")
         vendor.Service.EndSession()
-        Dim tick As Reflection.MethodInfo = GetType(frmNewLayout).GetMethod("TimerHeartBeat_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        tick.Invoke(modMain.MainForm, {modMain.MainForm.TimerHeartBeat, EventArgs.Empty})
+        TickHeartbeat()
         Assert.False(modMain.IsConnected)
         Assert.Contains(" :: Disconnecting client, determined unsecure by api", File.ReadAllText("obnovik_error.log"))
     End Sub
@@ -120,10 +124,9 @@ Public Class ConnectionTests
         vendor.SetCurrentVersion("99.0.0.0")
         ' The heartbeat timer goes on ticking while the prompt is open.
         modMain.MainForm.TimerHeartBeat.Interval = 100
-        Dim tick As Reflection.MethodInfo = GetType(frmNewLayout).GetMethod("TimerHeartBeat_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Try
             Using closer As New DialogCloser
-                tick.Invoke(modMain.MainForm, {modMain.MainForm.TimerHeartBeat, EventArgs.Empty})
+                TickHeartbeat()
                 Assert.Equal(New String() {"MessageBoxForm"}, closer.Closed.ToArray())
             End Using
         Finally
