@@ -140,8 +140,9 @@ Public Class ConnectionTests
         vendor.Service.SetPremium("demo", 30)
         Connect("demo", "demo123")
         modMain.VPN.Proc.Kill()
-        Assert.True(WaitFor(Function() Not modMain.IsConnected, 10))
-        Assert.Equal("Connection is not secure", modMain.MainForm.KryptonLabelConnectionStatus.Text)
+        ' The exit is handled on another thread, which sets IsConnected before the label.
+        Assert.True(WaitFor(Function() modMain.MainForm.KryptonLabelConnectionStatus.Text = "Connection is not secure", 10))
+        Assert.False(modMain.IsConnected)
     End Sub
 
     <Fact>
