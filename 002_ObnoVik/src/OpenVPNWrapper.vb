@@ -109,8 +109,8 @@ Public Class OpenVPNWrapper
 
     Friend Sub ProcessExited(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        Dim Process As Process = CType(sender, Process)
-        Process.Close()
+        Dim exitedProcess As Process = CType(sender, Process)
+        exitedProcess.Close()
 
         ' Any exit of OpenVPN, expected or not, marks the connection as not secure.
         RaiseEvent IsUnsecure()
@@ -152,15 +152,15 @@ Public Class OpenVPNWrapper
             ' ReadElementString moves past each one, and the next Read steps over the entry's
             ' end tag.
             xml.Read()
-            Dim E As New s_EndPoint
-            E.URL = xml.ReadElementString("url").Trim()
+            Dim host As New s_EndPoint
+            host.URL = xml.ReadElementString("url").Trim()
             ' A port that is not a number makes CInt throw. Start turns that into the "no
             ' hosts" error.
-            E.Port = CInt(xml.ReadElementString("port"))
+            host.Port = CInt(xml.ReadElementString("port"))
             ' Entries whose url is not a valid host name or IP are dropped, so the list can
             ' end up empty.
-            If Uri.CheckHostName(E.URL) <> UriHostNameType.Unknown Then
-                hosts.Add(E)
+            If Uri.CheckHostName(host.URL) <> UriHostNameType.Unknown Then
+                hosts.Add(host)
             End If
         End While
 
@@ -176,13 +176,13 @@ Public Class OpenVPNWrapper
         ' Select a random index (the intervall is between Zero and the max-value of the IList)
         Dim RandomIndex As Integer = RandomGenerator.Next(0, hosts.Count)
 
-        Dim t As Object = hosts(RandomIndex)
+        Dim host As Object = hosts(RandomIndex)
 
-        If t Is Nothing Then
+        If host Is Nothing Then
             Dim dummy As New s_EndPoint
             Return dummy
         Else
-            Return CType(t, s_EndPoint)
+            Return CType(host, s_EndPoint)
         End If
 
 
@@ -196,15 +196,15 @@ Public Class OpenVPNWrapper
         Dim Counter As Integer = 0
         ' Time is measured as seconds since midnight. Example: starting at 10:00:05 gives
         ' 36005.
-        Dim tm As Integer = Now.Hour * 60 * 60
-        tm += Now.Minute * 60
-        tm += Now.Second
-        Dim loghtml As String
+        Dim startSeconds As Integer = Now.Hour * 60 * 60
+        startSeconds += Now.Minute * 60
+        startSeconds += Now.Second
+        Dim logtext As String
 
 
         While True
             Application.DoEvents()
-            loghtml = ""
+            logtext = ""
             ' The counter runs 1 to 8 and then wraps to 0, so frames 0 to 8 are shown in turn.
             Counter += 1
             If Counter > 8 Then
@@ -223,21 +223,21 @@ Public Class OpenVPNWrapper
 
 
                 ' Fetch all data from the logfile
-                loghtml = sr.ReadToEnd
+                logtext = sr.ReadToEnd
                 sr.Close()
 
                 ' Get the last row in the log-file, exit if the connection has been initilized
-                Dim a() As String = Split(loghtml, vbCrLf)
+                Dim lines() As String = Split(logtext, vbCrLf)
 
                 ' Success is checked first, so a completed initialization wins over any older
                 ' error text that is still in the file.
-                If Right(a(UBound(a) - 1), Len("Initialization Sequence Completed")) = "Initialization Sequence Completed" Then ' Connection initialized
+                If Right(lines(UBound(lines) - 1), Len("Initialization Sequence Completed")) = "Initialization Sequence Completed" Then ' Connection initialized
                     RaiseEvent IsSecure()
                     sr.Close()
                     LogStream.Close()
                     LogStream.Dispose()
                     Exit While
-                ElseIf Right(a(UBound(a) - 1), Len("SIGTERM[soft,auth-failure] received, process exiting")) = "SIGTERM[soft,auth-failure] received, process exiting" Then 'A Single Strange Error has Occured
+                ElseIf Right(lines(UBound(lines) - 1), Len("SIGTERM[soft,auth-failure] received, process exiting")) = "SIGTERM[soft,auth-failure] received, process exiting" Then 'A Single Strange Error has Occured
                     ' Usually: Wrong username or password
 
                     ' Whenever a new authorization is sent by OpenVPN, the deamon will generate a new log file - We don't want that
@@ -247,13 +247,13 @@ Public Class OpenVPNWrapper
                         End If
                     Catch : End Try
 
-                    Dim a_u As API.UserAccountInformation = New API.UserAccountInformation
-                    Dim a_ds As DataSet = a_u.GetAccountInformation(modMain.cs.username)
+                    Dim account As API.UserAccountInformation = New API.UserAccountInformation
+                    Dim accountInfo As DataSet = account.GetAccountInformation(modMain.cs.username)
 
                     ' The account lookup tells two cases apart. A premium account gets the
                     ' wrong-credentials message. Anything else means premium settings were
                     ' used without a premium subscription.
-                    If CType(a_ds.Tables(0).Rows(0).Item("is_premium"), Boolean) = True Then
+                    If CType(accountInfo.Tables(0).Rows(0).Item("is_premium"), Boolean) = True Then
                         ' Is premium
                         If modMain.IsReconnecting = False Then MsgBox(modTranslate.Translate("You have provided a wrong username or password"))
 
@@ -263,11 +263,11 @@ Public Class OpenVPNWrapper
                         modMain.MainForm.TimerHeartBeat.Enabled = False
 
                         If TypeOf modMain.MainForm.MainControler Is ucDashboard Then
-                            Dim o As ucDashboard = modMain.MainForm.MainControler
-                            o.KryptonButtonConnect.Enabled = True
-                            o.KryptonButtonDisconnect.Enabled = False
-                            o.KryptonTextBoxUsername.Enabled = True
-                            o.KryptonTextBoxPassword.Enabled = True
+                            Dim dashboard As ucDashboard = modMain.MainForm.MainControler
+                            dashboard.KryptonButtonConnect.Enabled = True
+                            dashboard.KryptonButtonDisconnect.Enabled = False
+                            dashboard.KryptonTextBoxUsername.Enabled = True
+                            dashboard.KryptonTextBoxPassword.Enabled = True
                         End If
 
                         modMain.MainForm.PanelBackground.BackgroundImage = My.Resources.pvpn_bg_insecure
@@ -285,8 +285,8 @@ Public Class OpenVPNWrapper
                         Catch : End Try
 
                         modMain.SigMsg(modTranslate.Translate("Disconnected, your premium subscription has expired"))
-                        Dim NotPremium As New dlgNotPremium
-                        NotPremium.ShowDialog(MainForm)
+                        Dim dialog As New dlgNotPremium
+                        dialog.ShowDialog(MainForm)
                     End If
 
                     sr.Close()
@@ -296,13 +296,13 @@ Public Class OpenVPNWrapper
                     ' Close all instances of OpenVPN
                     modMain.CloseAllInstancesOfOpenVPN()
                     Exit While
-                ElseIf Right(a(UBound(a) - 1), Len("SIGTERM[soft,tun-stop] received, process exiting")) = "SIGTERM[soft,tun-stop] received, process exiting" Then
+                ElseIf Right(lines(UBound(lines) - 1), Len("SIGTERM[soft,tun-stop] received, process exiting")) = "SIGTERM[soft,tun-stop] received, process exiting" Then
                     modMain.SigConnect(username, password)
                     sr.Close()
                     LogStream.Close()
                     LogStream.Dispose()
                     Exit While
-                ElseIf loghtml.Contains("There are no TAP-Win32 adapters on this system.") = True Then
+                ElseIf logtext.Contains("There are no TAP-Win32 adapters on this system.") = True Then
                     ' Reinstall TAP drivers
                     modMain.SigMsg(modTranslate.Translate("Could not find TAP driver, installing and reconnecting") & "...")
                     modMain.ReinstallTAPDrivers()
@@ -316,7 +316,7 @@ Public Class OpenVPNWrapper
                     LogStream.Close()
                     LogStream.Dispose()
                     Exit While
-                ElseIf loghtml.Contains("All TAP-Win32 adapters on this system are currently in use.") = True Then
+                ElseIf logtext.Contains("All TAP-Win32 adapters on this system are currently in use.") = True Then
                     modMain.SigMsg(modTranslate.Translate("The TAP driver is busy, trying to reinstall") & "...")
 
                     ' Reinstall TAP-drivers
@@ -331,7 +331,7 @@ Public Class OpenVPNWrapper
                     LogStream.Close()
                     LogStream.Dispose()
                     Exit While
-                ElseIf loghtml.Contains("[HOST_NOT_FOUND]") = True Then
+                ElseIf logtext.Contains("[HOST_NOT_FOUND]") = True Then
                     RaiseEvent IsUnsecure()
                     modMain.SigMsg(modTranslate.Translate("Could not connect, verify the computers connection to the internet"))
                     sr.Close()
@@ -342,7 +342,7 @@ Public Class OpenVPNWrapper
                     modMain.CloseAllInstancesOfOpenVPN()
                     Exit While
 
-                ElseIf loghtml.Contains("TCP/UDP: Closing socket") = True Then
+                ElseIf logtext.Contains("TCP/UDP: Closing socket") = True Then
                     RaiseEvent IsUnsecure()
                     modMain.SigMsg(modTranslate.Translate("Connection disrupted, the client is not connected"))
                     sr.Close()
@@ -352,7 +352,7 @@ Public Class OpenVPNWrapper
                     ' Close all instances of OpenVPN
                     modMain.CloseAllInstancesOfOpenVPN()
                     Exit While
-                ElseIf loghtml.Contains("[soft,connection-reset]") = True Then
+                ElseIf logtext.Contains("[soft,connection-reset]") = True Then
                     RaiseEvent IsUnsecure()
                     modMain.SigMsg(modTranslate.Translate("Connection disrupted, the client is not connected"))
                     sr.Close()
@@ -371,11 +371,11 @@ Public Class OpenVPNWrapper
 
             End Try
 
-            Dim tm2 As Integer = Now.Hour * 60 * 60
-            tm2 += Now.Minute * 60
-            tm2 += Now.Second
+            Dim nowSeconds As Integer = Now.Hour * 60 * 60
+            nowSeconds += Now.Minute * 60
+            nowSeconds += Now.Second
 
-            Dim diff As Integer = tm2 - tm
+            Dim diff As Integer = nowSeconds - startSeconds
             ' This corrects for midnight. Started at 86390 (23:59:50), now 10 (00:00:10): 10 -
             ' 86390 + 86400 = 20 seconds.
             If diff < 0 Then diff += 24 * 60 * 60
@@ -387,11 +387,11 @@ Public Class OpenVPNWrapper
                 modMain.MainForm.NotifyIcon1.Icon = New Drawing.Icon("resources/icon_error.ico")
                 modMain.MainForm.NotifyIcon1.Text = modTranslate.Translate("Serious error") & "..."
 
-                Dim dgl As New dlgErrorDescription
-                dgl.LabelCaption.Text = modTranslate.Translate("Could not connect")
-                dgl.LabelDescription.Text = modTranslate.Translate("The client could not connect to the host")
-                dgl.KryptonTextBoxErrorDetails.Text = loghtml
-                dgl.Show()
+                Dim dialog As New dlgErrorDescription
+                dialog.LabelCaption.Text = modTranslate.Translate("Could not connect")
+                dialog.LabelDescription.Text = modTranslate.Translate("The client could not connect to the host")
+                dialog.KryptonTextBoxErrorDetails.Text = logtext
+                dialog.Show()
 
                 Exit While
             End If
@@ -421,7 +421,7 @@ Public Class OpenVPNWrapper
 
                 ' This data will contain the last modified content
 
-                Dim loghtml As String = sr.ReadToEnd
+                Dim logtext As String = sr.ReadToEnd
 
                 ' The task is accomplished, close the streams
 
@@ -432,13 +432,13 @@ Public Class OpenVPNWrapper
                 ' Any SIGTERM counts as a disrupted connection unless the log ends in the
                 ' auth-failure line, which WorkerCheckIfInitialized handles. Because it is
                 ' checked first, SIGTERM wins over the socket and reset checks below.
-                If loghtml.Contains("SIGTERM") = True AndAlso Right(RTrim(loghtml), Len("SIGTERM[soft,auth-failure] received, process exiting" & Chr(13) & Chr(10))) <> "SIGTERM[soft,auth-failure] received, process exiting" & Chr(13) & Chr(10) Then
+                If logtext.Contains("SIGTERM") = True AndAlso Right(RTrim(logtext), Len("SIGTERM[soft,auth-failure] received, process exiting" & Chr(13) & Chr(10))) <> "SIGTERM[soft,auth-failure] received, process exiting" & Chr(13) & Chr(10) Then
                     ' If the connection is failed, auth-failure is usually for some other reason. e.g. clock is wrong
                     RaiseEvent SeriousError(modTranslate.Translate("Connection disrupted, the client is not connected"), 0)
                     RaiseEvent ConnectionReset(True)
                     Exit While
 
-                ElseIf loghtml.Contains("TCP/UDP: Closing socket") = True Then
+                ElseIf logtext.Contains("TCP/UDP: Closing socket") = True Then
                     RaiseEvent IsUnsecure()
                     modMain.SigMsg(modTranslate.Translate("Connection disrupted, the client is not connected"))
 
@@ -455,7 +455,7 @@ Public Class OpenVPNWrapper
 
                     Exit While
 
-                ElseIf loghtml.Contains("[soft,connection-reset]") = True Then
+                ElseIf logtext.Contains("[soft,connection-reset]") = True Then
                     RaiseEvent SeriousError(modTranslate.Translate("Connection disrupted, the client is not connected"), 0)
 
                     ' Whenever a new authorization is sent by OpenVPN, the deamon will generate a new log file - We don't want that

@@ -65,9 +65,9 @@ Public Class SimpleUpdate
         ' Declining sets HasAskedForUpdate, so the prompt is not shown again while the
         ' application runs.
         If isCurrent = False AndAlso HasAskedForUpdate = False Then
-            Dim MsgBoxResult As Microsoft.VisualBasic.MsgBoxResult = MsgBox(modTranslate.Translate("A new version is available, press Ok to proceed to update software") & ".", MsgBoxStyle.OkCancel, "New version available")
+            Dim result As MsgBoxResult = MsgBox(modTranslate.Translate("A new version is available, press Ok to proceed to update software") & ".", MsgBoxStyle.OkCancel, "New version available")
 
-            If MsgBoxResult = MsgBoxResult.Ok Then
+            If result = MsgBoxResult.Ok Then
                 SigDisconnect(True, True)
                 Threading.Thread.Sleep(300)
                 Shell("ObnoVik.Updater.exe", AppWinStyle.NormalFocus, False, -1)
@@ -85,7 +85,7 @@ Public Class SimpleUpdate
     End Function
 
     Public Shared Sub TestUpdate()
-        Dim dl As New dlgUpdateRequired
-        dl.Show()
+        Dim dialog As New dlgUpdateRequired
+        dialog.Show()
     End Sub
 End Class

@@ -25,9 +25,9 @@ Public Class frmLoader
             End If
         Catch ex As Exception
             ' A loading exception opens the crash dialog with its message and stack trace.
-            Dim CrashReport As New dlgCrashReport()
-            CrashReport.Show()
-            CrashReport.TextBoxError.Text = ex.Message + vbCrLf + vbCrLf + ex.StackTrace
+            Dim dialog As New dlgCrashReport()
+            dialog.Show()
+            dialog.TextBoxError.Text = ex.Message + vbCrLf + vbCrLf + ex.StackTrace
         End Try
     End Sub
 

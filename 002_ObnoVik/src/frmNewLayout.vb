@@ -121,8 +121,8 @@ Public Class frmNewLayout
 
     Private Sub ToolStripMenuItemSigEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemSigEnd.Click
         'quit, sig_end
-        Dim x As New dlgSigEnd
-        If x.ShowDialog = Windows.Forms.DialogResult.Yes Then SigEnd()
+        Dim dialog As New dlgSigEnd
+        If dialog.ShowDialog = Windows.Forms.DialogResult.Yes Then SigEnd()
     End Sub
 
     Private Sub frmNewLayout_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -218,28 +218,28 @@ Public Class frmNewLayout
 #Region "HeartBeat"
 
     Private Function GetHeartBeatData() As String
-        Dim backgroundSplitterWebClient As New WebClient()
+        Dim client As New WebClient()
         ' A null proxy sends the request directly, skipping any system proxy.
-        backgroundSplitterWebClient.Proxy = Nothing
-        Dim backgroundSplitterStream As Stream
+        client.Proxy = Nothing
+        Dim stream As Stream
 
         Dim Version As FileVersionInfo = FileVersionInfo.GetVersionInfo(Application.ExecutablePath)
 
         ' The server decides is_current from the ProductVersion sent here.
         Dim Url As String = "https://api.vendor.example/client2/api.php?a=heartbeat&version=" & Version.ProductVersion
         Try
-            backgroundSplitterStream = backgroundSplitterWebClient.OpenRead(Url)
+            stream = client.OpenRead(Url)
         Catch ex As Exception
             Return String.Empty
         End Try
 
-        Dim backgroundImageContentReader As New StreamReader(backgroundSplitterStream)
-        Dim backgroundImageContent As String = ""
-        backgroundImageContent = backgroundImageContentReader.ReadToEnd()
-        backgroundImageContentReader.Close()
+        Dim reader As New StreamReader(stream)
+        Dim content As String = ""
+        content = reader.ReadToEnd()
+        reader.Close()
 
         ' Return contents
-        Return backgroundImageContent
+        Return content
     End Function
 
     Private Sub PerformHeartBeat()

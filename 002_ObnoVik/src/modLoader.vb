@@ -99,22 +99,22 @@ Module modLoader
                 Else
                     ' On Windows NT 6.0 the connection is made without the reachability check.
                     If Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major = 6 AndAlso Environment.OSVersion.Version.Minor = 0 Then
-                        sigConnect(cs.username, cs.password)
+                        SigConnect(cs.username, cs.password)
                     Else
                         If IIf(verify_connection = "true", True, False) Then
                             Try
                                 ' The timeout is 45000 ms, so startup can block for up to 45
                                 ' seconds here.
                                 If My.Computer.Network.Ping("ping.sunet.se", 45000) Then
-                                    sigConnect(cs.username, cs.password)
+                                    SigConnect(cs.username, cs.password)
                                 Else
-                                    sigMsg(Translate("Could not connect automatically, verify the computers connection to the internet"))
+                                    SigMsg(Translate("Could not connect automatically, verify the computers connection to the internet"))
                                 End If
                             Catch ex As Exception When TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is Net.NetworkInformation.PingException OrElse TypeOf ex Is Net.Sockets.SocketException
-                                sigMsg(Translate("Could not connect automatically, verify the computers connection to the internet"))
+                                SigMsg(Translate("Could not connect automatically, verify the computers connection to the internet"))
                             End Try
                         Else
-                            sigConnect(cs.username, cs.password)
+                            SigConnect(cs.username, cs.password)
                         End If
                     End If
                 End If

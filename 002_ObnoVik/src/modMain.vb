@@ -82,7 +82,7 @@ Module modMain
 
     Sub SigBackupLog(Optional ByVal SubmitLog As Boolean = False)
         Try
-            Dim Day, Time, LogFileName, Minut, Mounth, Year As String
+            Dim Day, Hour, LogFileName, Minut, Mounth, Year As String
 
             ' Each part is padded to two digits, so day 5, month 3, hour 9, minute 7 gives "0503"
             ' + year + "-0907.log". The year already has four digits and is left as is.
@@ -90,10 +90,10 @@ Module modMain
             Mounth = IIf(Len(Now.Month.ToString) <= 1, "0" & Now.Month.ToString, Now.Month.ToString)
             Year = IIf(Len(Now.Year.ToString) <= 1, "0" & Now.Year.ToString, Now.Year.ToString)
 
-            Time = IIf(Len(Now.Hour.ToString) <= 1, "0" & Now.Hour.ToString, Now.Hour.ToString)
+            Hour = IIf(Len(Now.Hour.ToString) <= 1, "0" & Now.Hour.ToString, Now.Hour.ToString)
             Minut = IIf(Len(Now.Minute.ToString) <= 1, "0" & Now.Minute.ToString, Now.Minute.ToString)
 
-            LogFileName = Day & Mounth & Year & "-" & Time & Minut & ".log"
+            LogFileName = Day & Mounth & Year & "-" & Hour & Minut & ".log"
 
             Dim localAppData As String = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
             If IO.File.Exists(localAppData & "\obnovik.log") Then
@@ -112,12 +112,12 @@ Module modMain
 
     Public Sub SigConnect(ByVal username As String, ByVal password As String)
         Dim verify_connection, localAppData As String
-        ' Pinging is skipped on NT 6.0 both here and in the reconnect wait below.
-        Dim pingcheck As Boolean
+        Dim disablepremiumcheck As Boolean
         localAppData = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
         Dim inifile As New IniFile(localAppData & "\obnovik.ini")
         verify_connection = inifile.GetString("settings", "verify_connection", "true")
 
+        ' Pinging is skipped on NT 6.0 both here and in the reconnect wait below.
         If (Environment.OSVersion.Platform <> PlatformID.Win32NT OrElse Environment.OSVersion.Version.Major <> 6 OrElse Environment.OSVersion.Version.Minor <> 0) Then
             If IIf(verify_connection = "true", True, False) Then
                 Try
@@ -138,8 +138,8 @@ Module modMain
         ' during it.
         IsWorking()
 
-        pingcheck = IIf(inifile.GetString("settings", "disablepremiumcheck", "false") = "true", True, False)
-        If (pingcheck = False) Then
+        disablepremiumcheck = IIf(inifile.GetString("settings", "disablepremiumcheck", "false") = "true", True, False)
+        If (disablepremiumcheck = False) Then
             Try
                 ' Check if the users account is even premium
                 Dim acc As ObnoVik.API.UserAccountInformation = New ObnoVik.API.UserAccountInformation()
@@ -183,8 +183,8 @@ Module modMain
                     End Try
 
                     SigMsg(modTranslate.Translate("Disconnected, your premium subscription has expired"))
-                    Dim i As New dlgNotPremium
-                    i.ShowDialog(MainForm)
+                    Dim dialog As New dlgNotPremium
+                    dialog.ShowDialog(MainForm)
                     SigDisconnect(True)
                     Exit Sub
 
@@ -580,9 +580,9 @@ Module modMain
         End Try
 
         SigMsg(modTranslate.Translate("Disconnected, your premium subscription has expired"))
-        Dim i As New dlgNotPremium()
+        Dim dialog As New dlgNotPremium()
 
-        i.ShowDialog(MainForm)
+        dialog.ShowDialog(MainForm)
 
     End Sub
 

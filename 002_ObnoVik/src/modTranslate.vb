@@ -27,16 +27,16 @@ Module modTranslate
         Dim dict_id As Integer
         Try
             dict_id = GetDictId(selectedlanguage)
-        Catch ex2 As IndexOutOfRangeException
+        Catch ex As IndexOutOfRangeException
             Return s
         End Try
 
         ' Doubling single quotes keeps the filter literal valid. For example, Don't becomes
         ' 'Don''t'.
-        Dim f = dictionary.Tables("key").Select("basetext='" & Replace(s, "'", "''") & "' AND dictionary_Id=" & dict_id)
+        Dim rows = dictionary.Tables("key").Select("basetext='" & Replace(s, "'", "''") & "' AND dictionary_Id=" & dict_id)
         Dim tmp As String
         Try
-            tmp = f(0).Item("translation").ToString
+            tmp = rows(0).Item("translation").ToString
         Catch ex As IndexOutOfRangeException
             tmp = s
         End Try

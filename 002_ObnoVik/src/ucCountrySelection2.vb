@@ -63,7 +63,7 @@ Public Class ucCountrySelection2
     ''' Labels are translated before the saved choice is applied, so the checked button already
     ''' shows its translated text.
     ''' </summary>
-    Private Sub ucCountrySelection_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ucCountrySelection2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ReTranslate()
 
         Dim path As String = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)

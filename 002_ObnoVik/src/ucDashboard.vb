@@ -176,7 +176,7 @@ Public Class ucDashboard
 
     End Sub
 
-    Private Sub ucMainAccount_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ucDashboard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' LoadConfig fills the country list, and ReTranslate rebuilds it again with translated
         ' text.
         LoadConfig()
@@ -269,9 +269,9 @@ Public Class ucDashboard
 
         ' The match ignores case, and the loop does not stop, so if names repeat, the last
         ' matching entry stays selected.
-        For Each sitem As String In Me.KryptonComboBoxLanguage.Items
-            If LCase(sitem) = LCase(selectedlanguage) Then
-                Me.KryptonComboBoxLanguage.SelectedItem = sitem
+        For Each item As String In Me.KryptonComboBoxLanguage.Items
+            If LCase(item) = LCase(selectedlanguage) Then
+                Me.KryptonComboBoxLanguage.SelectedItem = item
             End If
         Next
 
@@ -319,8 +319,8 @@ Public Class ucDashboard
             ' appended to. Any failure here is swallowed, so logging never blocks the disconnect
             ' below.
             Dim outFile As New IO.StreamWriter("obnovik_error.log", True)
-            Dim daString As String = DateTime.Now.ToString
-            outFile.WriteLine(daString & " :: " & "Disconnecting, user action")
+            Dim timestamp As String = DateTime.Now.ToString
+            outFile.WriteLine(timestamp & " :: " & "Disconnecting, user action")
             outFile.Close()
         Catch ex As Exception
         End Try
@@ -417,7 +417,7 @@ Public Class ucDashboard
 
     End Sub
 
-    Private Sub PictureBox1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxServerInformation.MouseEnter
+    Private Sub PictureBoxServerInformation_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxServerInformation.MouseEnter
         ' The tooltip is set on each hover so its text follows the current language.
         ToolTip1.SetToolTip(Me.PictureBoxServerInformation, Translate("Trafic information may be logged at the selected location."))
     End Sub

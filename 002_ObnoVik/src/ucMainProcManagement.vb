@@ -64,9 +64,9 @@ Public Class ucMainProcManagement
     End Sub
 
     Private Sub KryptonButtonAddProgram_Click(sender As System.Object, e As System.EventArgs) Handles KryptonButtonAddProgram.Click
-        Dim f As New dlgAddProcess
-        Dim d As DialogResult = f.ShowDialog(Me)
-        f.Dispose()
+        Dim dialog As New dlgAddProcess
+        Dim d As DialogResult = dialog.ShowDialog(Me)
+        dialog.Dispose()
         ' Refreshed whatever the dialog returned, so cancelling also reloads the list.
         PopulateControls(ListViewProcesses)
     End Sub

@@ -108,7 +108,7 @@ Public Class ucSettings
     ''' Initialize_ComboBoxLanguage runs last, so selecting the current language hits the early exit
     ''' in the change handler.
     ''' </summary>
-    Private Sub ucMainAccount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ucSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadConfig()
         ReTranslate()
         Initialize_ComboBoxLanguage()

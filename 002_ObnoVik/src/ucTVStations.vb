@@ -25,10 +25,9 @@ Public Class ucTVStations
 #End Region
 
     ''' <summary>
-    ''' Despite its name, this handles this control's own Load, so the captions appear translated
-    ''' from first display.
+    ''' Translates the captions on Load, so they appear translated from first display.
     ''' </summary>
-    Private Sub ucMainAccount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ucTVStations_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ReTranslate()
     End Sub
 

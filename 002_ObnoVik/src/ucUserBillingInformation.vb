@@ -37,7 +37,7 @@ Public Class ucUserBillingInformation : Implements ITranslateable
 
     End Sub
 
-    Private Sub ucMainAccount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ucUserBillingInformation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ReTranslate()
     End Sub
 

@@ -65,7 +65,7 @@ Module modAPI
         asmbly = System.Diagnostics.FileVersionInfo.GetVersionInfo(Application.ExecutablePath)
 
         Dim url As String = "https://api.vpnclient.example/client2/api.php?a=check_ip"
-        Dim triwhatever As String = "https://mirror.vpnclient.example/client/api.php?a=check_ip"
+        Dim mirrorUrl As String = "https://mirror.vpnclient.example/client/api.php?a=check_ip"
         Dim webClient As New WebClient
         webClient.Proxy = Nothing
         Dim stream As Stream
@@ -80,7 +80,7 @@ Module modAPI
             stream = webClient.OpenRead(url) ' Go to API
         Catch
             Try
-                stream = webClient.OpenRead(triwhatever)
+                stream = webClient.OpenRead(mirrorUrl)
             Catch e As Exception
                 Return False
             End Try
