@@ -60,10 +60,9 @@ Public Class ClientSettings
         Dim result(CInt((stream.Length - 1))) As Byte
         stream.Read(result, 0, CInt(stream.Length))
         cs.Close()
-        Dim encoding2 As New UTF8Encoding
 
         ' Return the decrypted text.
-        Return encoding2.GetString(result)
+        Return encoding.GetString(result)
     End Function
 
     Public Sub New()

@@ -15,14 +15,11 @@ Class CrashReport
         postData.TrimStart("&")
     End Sub
     Public Sub Post()
-        Dim retstr As String = _
-       Me.url & postData
-
         Using client As WebClient = New WebClient
             client.Proxy = Nothing
 
             ' Download the resource.
-            Dim strm As Stream = client.OpenRead(retstr)
+            Dim strm As Stream = client.OpenRead(Me.url & postData)
             strm.Close()
         End Using
     End Sub

@@ -19,7 +19,6 @@ Public Class OpenVPNWrapper
 
     Public Proc As New Process
 
-    Dim ProcOut As String
     Private hosts As ArrayList
 
     Event IsSecure()
@@ -36,7 +35,7 @@ Public Class OpenVPNWrapper
         Dim seleted_prefered_country As String = iniSettings.GetString("settings", "selected_country", "SE")
         ' Only the exact text "true" turns the firewall bypass on; any other value leaves it
         ' off.
-        Dim IsBypassFirewall As Boolean = IIf(iniSettings.GetString("settings", "bypass_firewall", "false") = "true", True, False)
+        Dim IsBypassFirewall As Boolean = (iniSettings.GetString("settings", "bypass_firewall", "false") = "true")
         Dim ConfigurationFile As String
         Dim endpoint As s_EndPoint
 
@@ -104,7 +103,7 @@ Public Class OpenVPNWrapper
     End Sub
 
     Public Function IsProcRunning() As Boolean
-        Return IIf(Proc.HasExited = True, False, True)
+        Return Not Proc.HasExited
     End Function
 
     Friend Sub ProcessExited(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -432,7 +431,7 @@ Public Class OpenVPNWrapper
                 ' Any SIGTERM counts as a disrupted connection unless the log ends in the
                 ' auth-failure line, which WorkerCheckIfInitialized handles. Because it is
                 ' checked first, SIGTERM wins over the socket and reset checks below.
-                If logtext.Contains("SIGTERM") = True AndAlso Right(RTrim(logtext), Len("SIGTERM[soft,auth-failure] received, process exiting" & Chr(13) & Chr(10))) <> "SIGTERM[soft,auth-failure] received, process exiting" & Chr(13) & Chr(10) Then
+                If logtext.Contains("SIGTERM") = True AndAlso Right(RTrim(logtext), Len("SIGTERM[soft,auth-failure] received, process exiting" & vbCrLf)) <> "SIGTERM[soft,auth-failure] received, process exiting" & vbCrLf Then
                     ' If the connection is failed, auth-failure is usually for some other reason. e.g. clock is wrong
                     RaiseEvent SeriousError(modTranslate.Translate("Connection disrupted, the client is not connected"), 0)
                     RaiseEvent ConnectionReset(True)

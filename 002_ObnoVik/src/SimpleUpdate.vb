@@ -34,7 +34,6 @@ Public Class SimpleUpdate
         End Try
 
         reader = New StreamReader(stream)
-        xmlText = ""
         xmlText = reader.ReadToEnd
         reader.Close()
         client.Dispose()

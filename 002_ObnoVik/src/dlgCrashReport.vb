@@ -30,7 +30,7 @@ Public Class dlgCrashReport
             _RestartProcessinfo.UseShellExecute = True
             _RestartProcessinfo.WorkingDirectory = Environment.CurrentDirectory
             _RestartProcessinfo.FileName = Application.ExecutablePath
-            Dim _RestartProcess As Process = System.Diagnostics.Process.Start(_RestartProcessinfo)
+            System.Diagnostics.Process.Start(_RestartProcessinfo)
             Application.Exit()
         Catch _Err As Exception
             MsgBox("Kunde inte starta om, stänger ner...", MsgBoxStyle.Critical)

@@ -35,7 +35,7 @@ Public Class dlgUpdateRequired
         pi.FileName = "install.exe"
 
         Try
-            Dim Proc As Process = Process.Start(pi)
+            Process.Start(pi)
         Catch err As Win32Exception
             ButtonInstall.Enabled = True
             ButtonCancel.Enabled = True

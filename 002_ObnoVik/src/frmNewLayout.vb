@@ -192,7 +192,6 @@ Public Class frmNewLayout
     Private Sub ToolStripMenuItemDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemDisconnect.Click
         Try
             'log to file
-            Dim MyLocalUserPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
             ' The log path is relative, so the file lands in the current working directory; True
             ' appends instead of overwriting.
             Dim FileWriter As StreamWriter = New System.IO.StreamWriter("obnovik_error.log", True)
@@ -234,8 +233,7 @@ Public Class frmNewLayout
         End Try
 
         Dim reader As New StreamReader(stream)
-        Dim content As String = ""
-        content = reader.ReadToEnd()
+        Dim content As String = reader.ReadToEnd()
         reader.Close()
 
         ' Return contents
@@ -285,9 +283,6 @@ Public Class frmNewLayout
                     End If
                 End If
             End If
-            ' is secure ?
-
-
         Next
 
         If Not LatestVersion Then
@@ -316,7 +311,6 @@ Public Class frmNewLayout
 
             Try
                 'log to file
-                Dim MyLocalUserPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
                 Dim FileWriter As StreamWriter = New System.IO.StreamWriter("obnovik_error.log", True)
                 Dim Timespamp As String = DateTime.Now.ToString
                 FileWriter.WriteLine(Timespamp & " :: " & "Disconnecting client, determined unsecure by api")
@@ -355,7 +349,6 @@ Public Class frmNewLayout
 
                     Try
                         'log to file
-                        Dim MyLocalUserPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
                         Dim FileWriter As StreamWriter = New System.IO.StreamWriter("obnovik_error.log", True)
                         Dim Timespamp As String = DateTime.Now.ToString
                         FileWriter.WriteLine(Timespamp & " :: " & "Disconnecting client, heartbeat failure after 5 tries")
@@ -395,7 +388,4 @@ Public Class frmNewLayout
 
     End Sub
 
-#Region "Auto Quick Connect"
-
-#End Region
 End Class

@@ -39,8 +39,7 @@ Module modLoader
 
         If Not (ObnoVik.Client.UAC.IsAdmin()) Then
             Dim frmUac As New dlgUAC
-            Dim r As Windows.Forms.DialogResult = frmUac.ShowDialog
-            If r = Windows.Forms.DialogResult.Abort Then Return False
+            If frmUac.ShowDialog = Windows.Forms.DialogResult.Abort Then Return False
         End If
 
         CloseAllInstancesOfOpenVPN()
@@ -82,18 +81,16 @@ Module modLoader
         End Try
 
         Dim oInifile As New IniFile(appdata & "\obnovik.ini")
-        Dim autoconnect As String = "false"
-        autoconnect = oInifile.GetString("settings", "autoconnect", "false")
+        Dim autoconnect As String = oInifile.GetString("settings", "autoconnect", "false")
 
-        Dim verify_connection As String = "true"
-        verify_connection = oInifile.GetString("settings", "verify_connection", "true")
+        Dim verify_connection As String = oInifile.GetString("settings", "verify_connection", "true")
 
         ' cs stays Nothing when the ClientSettings constructor throws.
         If IsNothing(cs) Then
             ClientSettings.Clear()
         Else
             ' Only the exact, case-sensitive text "true" in the ini turns on auto-connect.
-            If IIf(autoconnect = "true", True, False) Then
+            If autoconnect = "true" Then
                 If cs.username = String.Empty Or cs.password = String.Empty Then
                     MainForm.Show()
                 Else
@@ -101,7 +98,7 @@ Module modLoader
                     If Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major = 6 AndAlso Environment.OSVersion.Version.Minor = 0 Then
                         SigConnect(cs.username, cs.password)
                     Else
-                        If IIf(verify_connection = "true", True, False) Then
+                        If verify_connection = "true" Then
                             Try
                                 ' The timeout is 45000 ms, so startup can block for up to 45
                                 ' seconds here.

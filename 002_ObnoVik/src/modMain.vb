@@ -55,7 +55,7 @@ Module modMain
             Dim localAppData As String = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
             Dim inifile As New IniFile(localAppData & "\obnovik.ini")
             display_notifications = inifile.GetString("settings", "display_notifications", "true")
-            If IIf(display_notifications = "true", True, False) Then
+            If display_notifications = "true" Then
                 With MainForm.NotifyIcon1
                     .BalloonTipTitle = "ObnoVik"
                     .BalloonTipText = message
@@ -119,7 +119,7 @@ Module modMain
 
         ' Pinging is skipped on NT 6.0 both here and in the reconnect wait below.
         If (Environment.OSVersion.Platform <> PlatformID.Win32NT OrElse Environment.OSVersion.Version.Major <> 6 OrElse Environment.OSVersion.Version.Minor <> 0) Then
-            If IIf(verify_connection = "true", True, False) Then
+            If verify_connection = "true" Then
                 Try
                     ' Skipped entirely on Windows NT 6.0 or when verify_connection is anything but
                     ' "true". A ping that throws is ignored and the connect goes ahead; only a
@@ -138,7 +138,7 @@ Module modMain
         ' during it.
         IsWorking()
 
-        disablepremiumcheck = IIf(inifile.GetString("settings", "disablepremiumcheck", "false") = "true", True, False)
+        disablepremiumcheck = (inifile.GetString("settings", "disablepremiumcheck", "false") = "true")
         If (disablepremiumcheck = False) Then
             Try
                 ' Check if the users account is even premium
@@ -309,7 +309,7 @@ Module modMain
             Dim verify_connection_default As String
             Dim inifile As New IniFile(localAppData & "\obnovik.ini")
 
-            autoreconnect = IIf(inifile.GetString("settings", "autoreconnect", "false") = "true", True, False)
+            autoreconnect = (inifile.GetString("settings", "autoreconnect", "false") = "true")
             verify_connection_default = inifile.GetString("settings", "verify_connection", "true")
 
             If autoreconnect Then
@@ -329,7 +329,7 @@ Module modMain
                     ' Check if computer is online or not
                     If (Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major = 6 AndAlso Environment.OSVersion.Version.Minor = 0) Then
                         netcheck = True
-                    ElseIf (IIf(verify_connection_default = "true", True, False)) Then
+                    ElseIf (verify_connection_default = "true") Then
                         Try
                             If My.Computer.Network.Ping("ping.sunet.se", 45000) Then
                                 netcheck = True
@@ -626,8 +626,6 @@ Module modMain
     ''' overwritten each time.
     ''' </summary>
     Sub StoreClientSettings(ByVal Cert As String, ByVal Key As String)
-        Dim success As Boolean = False
-
         Try
             Dim sr As New IO.StreamWriter("client.xml", False)
             sr.WriteLine("<?xml version=""1.0"" encoding=""UTF-8""?>" & _

@@ -35,9 +35,6 @@ Public Class ucDashboard
 #End Region
 
     Private Sub LoadConfig()
-        Dim appDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-        Dim ini As New IniFile(appDataPath & "\obnovik.ini")
-        Dim DisplayNotifications As String = ini.GetString("settings", "display_notifications", "true")
         cs = New ClientSettings()
         ' If either stored value is empty, the pair is treated as absent. Any stored credentials
         ' are cleared, and failures while clearing are ignored.
@@ -200,7 +197,6 @@ Public Class ucDashboard
     End Sub
 
     Public Sub DoConnect()
-        Dim appDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
 
         ' Both markers are updated before the early exit, so the user sees every empty field at
         ' once.
@@ -314,7 +310,6 @@ Public Class ucDashboard
 
     Private Sub KryptonButtonDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButtonDisconnect.Click
         Try
-            Dim appDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
             ' The path is relative, so the file lands in the current working directory and is
             ' appended to. Any failure here is swallowed, so logging never blocks the disconnect
             ' below.
@@ -426,7 +421,6 @@ Public Class ucDashboard
         ' Unchecking discards remembered credentials immediately, not on the next connect, and
         ' resets cs to a fresh ClientSettings.
         If Me.KryptonCheckBoxRememberUsernamePassword.Checked = False Then
-            Dim appDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
             Try
                 ClientSettings.Clear()
             Catch ex As Exception

@@ -65,7 +65,7 @@ Public Class ucMainProcManagement
 
     Private Sub KryptonButtonAddProgram_Click(sender As System.Object, e As System.EventArgs) Handles KryptonButtonAddProgram.Click
         Dim dialog As New dlgAddProcess
-        Dim d As DialogResult = dialog.ShowDialog(Me)
+        dialog.ShowDialog(Me)
         dialog.Dispose()
         ' Refreshed whatever the dialog returned, so cancelling also reloads the list.
         PopulateControls(ListViewProcesses)

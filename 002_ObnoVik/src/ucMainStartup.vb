@@ -26,8 +26,8 @@ Public Class ucMainStartup
 
         ' Any value other than "true", including the "false" default for a missing key, leaves the
         ' box unchecked.
-        CheckBoxSettingsAutoconnect.Checked = IIf(AutoConnStr = "true", True, False)
-        CheckBoxAutomaticReconnect.Checked = IIf(AutoReconnStr = "true", True, False)
+        CheckBoxSettingsAutoconnect.Checked = (AutoConnStr = "true")
+        CheckBoxAutomaticReconnect.Checked = (AutoReconnStr = "true")
         CheckBoxSettingsApplicationAutostart.Checked = IsCurrentKey("ObnoVik")
     End Sub
 
@@ -50,8 +50,6 @@ Public Class ucMainStartup
     End Sub
 
     Private Sub CheckBoxAutomaticReconnect_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxAutomaticReconnect.CheckedChanged
-        Dim confpath = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-
         ' Auto-reconnect needs both a saved username and password; if either is empty, the box is
         ' turned back off.
         If CheckBoxAutomaticReconnect.Checked = True AndAlso (cs.username = String.Empty Or cs.password = String.Empty) Then

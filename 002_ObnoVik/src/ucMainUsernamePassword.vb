@@ -19,7 +19,6 @@ Public Class ucMainUsernamePassword
 #Region "Functions"
 
     Private Sub LoadConfig()
-        Dim lApplicationFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
 
         If (cs.username <> String.Empty) And (cs.password <> String.Empty) Then
             ' Setting Checked raises CheckedChanged, which runs SaveConfig while both boxes are
@@ -44,7 +43,6 @@ Public Class ucMainUsernamePassword
     End Sub
 
     Private Sub SaveConfig()
-        Dim lApplicationFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
 
         ' Both fields are checked before exiting so both markers update together. While either
         ' field is empty, the previously stored pair is kept.
@@ -80,7 +78,6 @@ Public Class ucMainUsernamePassword
 #End Region
 
     Private Sub CheckBoxRememberUsernamePassword_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxRememberUsernamePassword.CheckedChanged
-        Dim lApplicationFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
 
         If CheckBoxRememberUsernamePassword.Checked Then
             GroupBoxLoginInformation.Enabled = True

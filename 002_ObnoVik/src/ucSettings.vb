@@ -50,11 +50,11 @@ Public Class ucSettings
         Else
             KryptonCheckBoxDisplayNotifications.Checked = False
         End If
-        KryptonCheckBoxVerifyConnection.Checked = IIf(verify_connection = "true", True, False)
-        KryptonCheckBoxConnectOnStartup.Checked = IIf(autoconnect = "true", True, False)
-        KryptonCheckBoxAutomaticReconnect.Checked = IIf(autoreconnect = "true", True, False)
-        KryptonCheckBoxBypassFirewall.Checked = IIf(bypass_firewall = "true", True, False)
-        KryptonCheckBoxDisablePremiumCheck.Checked = IIf(disablePremiumCheck = "true", True, False)
+        KryptonCheckBoxVerifyConnection.Checked = (verify_connection = "true")
+        KryptonCheckBoxConnectOnStartup.Checked = (autoconnect = "true")
+        KryptonCheckBoxAutomaticReconnect.Checked = (autoreconnect = "true")
+        KryptonCheckBoxBypassFirewall.Checked = (bypass_firewall = "true")
+        KryptonCheckBoxDisablePremiumCheck.Checked = (disablePremiumCheck = "true")
         ' Turning this on fires SaveAutostart, which writes the key again with the current
         ' executable path each time the page loads.
         KryptonCheckBoxApplicationAutostart.Checked = LocalRegistry.IsCurrentKey("ObnoVik")
@@ -131,7 +131,6 @@ Public Class ucSettings
     End Sub
 
     Private Sub KryptonCheckBoxAutomaticReconnect_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonCheckBoxAutomaticReconnect.CheckedChanged
-        Dim strUserAppData As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData)
         ' Setting Checked to False below re-enters this handler, which then only saves. The
         ' message can also appear during LoadConfig, and the setting is then saved as off.
         If Me.KryptonCheckBoxAutomaticReconnect.Checked AndAlso (cs.username = String.Empty Or cs.password = String.Empty) Then

@@ -26,8 +26,7 @@ Module modAPI
         End Try
 
         Dim reader As StreamReader = New StreamReader(stream) 'Get stringstream
-        Dim data As String = "" 'filled string from reader
-        data = reader.ReadToEnd 'dump the reader data into the string
+        Dim data As String = reader.ReadToEnd 'dump the reader data into the string
         reader.Close()
 
         Dim xmldoc = New XmlDocument() 'xmldoc var
@@ -61,9 +60,6 @@ Module modAPI
         End If
 
 
-        Dim asmbly As System.Diagnostics.FileVersionInfo
-        asmbly = System.Diagnostics.FileVersionInfo.GetVersionInfo(Application.ExecutablePath)
-
         Dim url As String = "https://api.vpnclient.example/client2/api.php?a=check_ip"
         Dim mirrorUrl As String = "https://mirror.vpnclient.example/client/api.php?a=check_ip"
         Dim webClient As New WebClient
@@ -71,8 +67,6 @@ Module modAPI
         Dim stream As Stream
 
         Dim is_secure As Boolean = False
-
-        Dim curip As String = ""
 
         ' The mirror is tried only after the primary fails. False is returned only when both
         ' requests fail.
@@ -88,8 +82,7 @@ Module modAPI
         End Try
 
         Dim reader As StreamReader = New StreamReader(stream) 'Get stringstream
-        Dim data As String = "" 'filled string from reader
-        data = reader.ReadToEnd 'dump the reader data into the string
+        Dim data As String = reader.ReadToEnd 'dump the reader data into the string
         reader.Close()
 
         Dim xmldoc = New XmlDocument() 'xmldoc var

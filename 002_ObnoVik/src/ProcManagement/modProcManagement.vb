@@ -26,8 +26,7 @@ Module modProcManagement
         ' Load cannot fail on a missing file.
         If File.Exists(appdata & "\proclist.xml") = False Then
             Dim tsw As IO.StreamWriter
-            Dim str As String = ""
-            str = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
+            Dim str As String = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
             tsw = IO.File.CreateText(appdata & "\proclist.xml")
             tsw.WriteLine(str)
             tsw.Flush()
@@ -73,8 +72,7 @@ Module modProcManagement
         If Not is_premium Then Exit Sub
         If File.Exists(appdata & "\proclist.xml") = False Then
             Dim tsw As IO.StreamWriter
-            Dim str As String = ""
-            str = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
+            Dim str As String = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
             tsw = IO.File.CreateText(appdata & "\proclist.xml")
             tsw.WriteLine(str)
             tsw.Flush()
@@ -85,8 +83,6 @@ Module modProcManagement
         ' The web service is asked again on every call. An unreachable service or a non-premium
         ' account means no program is opened.
         If Not modAPI.is_premium(cs.username) Then Exit Sub
-
-        Dim al As New ArrayList
 
         Dim xmlDoc = New XmlDocument() 'xmldoc var
         xmlDoc.Load(appdata & "\proclist.xml") 'load the string into the xml doc
@@ -117,16 +113,13 @@ Module modProcManagement
         Dim appdata As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
         If File.Exists(appdata & "\proclist.xml") = False Then
             Dim tsw As IO.StreamWriter
-            Dim str As String = ""
-            str = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
+            Dim str As String = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
             tsw = IO.File.CreateText(appdata & "\proclist.xml")
             tsw.WriteLine(str)
             tsw.Flush()
             tsw.Close()
             tsw.Dispose()
         End If
-
-        Dim al As New ArrayList
 
         Dim xmlDoc = New XmlDocument() 'xmldoc var
         xmlDoc.Load(appdata & "\proclist.xml") 'load the string into the xml doc
@@ -144,16 +137,13 @@ Module modProcManagement
         Dim appdata As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
         If File.Exists(appdata & "\proclist.xml") = False Then
             Dim tsw As IO.StreamWriter
-            Dim str As String = ""
-            str = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
+            Dim str As String = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
             tsw = IO.File.CreateText(appdata & "\proclist.xml")
             tsw.WriteLine(str)
             tsw.Flush()
             tsw.Close()
             tsw.Dispose()
         End If
-
-        Dim al As New ArrayList
 
         Dim xmlDoc = New XmlDocument() 'xmldoc var
         xmlDoc.Load(appdata & "\proclist.xml") 'load the string into the xml doc
@@ -175,16 +165,13 @@ Module modProcManagement
         Dim appdata As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
         If File.Exists(appdata & "\proclist.xml") = False Then
             Dim tsw As IO.StreamWriter
-            Dim str As String = ""
-            str = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
+            Dim str As String = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
             tsw = IO.File.CreateText(appdata & "\proclist.xml")
             tsw.WriteLine(str)
             tsw.Flush()
             tsw.Close()
             tsw.Dispose()
         End If
-
-        Dim al As New ArrayList
 
         Dim xmlDoc = New XmlDocument() 'xmldoc var
         xmlDoc.Load(appdata & "\proclist.xml") 'load the string into the xml doc
@@ -208,8 +195,7 @@ Module modProcManagement
         Dim appdata As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
         If File.Exists(appdata & "\proclist.xml") = False Then
             Dim tsw As IO.StreamWriter
-            Dim str As String = ""
-            str = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
+            Dim str As String = "<?xml version=""1.0"" encoding=""iso-8859-1""?><proclist></proclist>"
             tsw = IO.File.CreateText(appdata & "\proclist.xml")
             tsw.WriteLine(str)
             tsw.Flush()
