@@ -142,7 +142,7 @@ Public Class frmNewLayout
 
         'set version string
         ToolStripStatusLabel1.Text = Translate("Version") & ": " & _
-            FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion.ToString
+            FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion
 
         'Translate UI dynamically
         TranslateAll()

@@ -113,7 +113,7 @@ Public Class frmNewMain
     Private Sub frmNewMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Replaces the designer's fixed version text with the executable's file version.
-        ToolStripStatusLabel1.Text = Translate("Version") & ": " & FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion.ToString()
+        ToolStripStatusLabel1.Text = Translate("Version") & ": " & FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion
 
         TranslateAll()
 
