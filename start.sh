@@ -26,7 +26,7 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/443) 2>/dev/null; then
   trap "while running; do sleep 1; done; kill $!" EXIT
   sleep 2
 fi
-dotnet build 002_ObnoVik/src/ObnoVik.vbproj -nologo -v q -o "$install" >/dev/null
+dotnet build ObnoVik/src/ObnoVik.vbproj -nologo -v q -o "$install" >/dev/null
 # Mono looks for a program at its path with the backslashes turned into folders, but runs it and
 # File.Exists finds it under the literal name: both names are laid out.
 lay() {
