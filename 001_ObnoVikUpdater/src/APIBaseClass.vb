@@ -11,7 +11,7 @@ Public MustInherit Class APIBaseClass
     ''' URL-encoded. Passing Nothing sends only the a= function.
     ''' </summary>
     Protected Function GetXMLResponse(ByVal [Function] As String, ByVal Params As ArrayList) As Xml.XmlTextReader
-        Dim Q As String() 'Name, Value pair array
+        Dim Pair As String() 'Name, Value pair array
         Dim ParamCollection As System.Text.StringBuilder = New System.Text.StringBuilder
         ParamCollection.Append(My.Settings.api_url)
         ParamCollection.Append("?a=")
@@ -19,11 +19,11 @@ Public MustInherit Class APIBaseClass
 
         If Not IsNothing(Params) Then
             'Add any parameters passed in
-            For Each Q In Params
+            For Each Pair In Params
                 ParamCollection.Append("&")
-                ParamCollection.Append(System.Web.HttpUtility.UrlEncode(Q(0)))
+                ParamCollection.Append(System.Web.HttpUtility.UrlEncode(Pair(0)))
                 ParamCollection.Append("=")
-                ParamCollection.Append(System.Web.HttpUtility.UrlEncode(Q(1)))
+                ParamCollection.Append(System.Web.HttpUtility.UrlEncode(Pair(1)))
             Next
         End If
 

@@ -11,12 +11,11 @@ Public Class CheckForNewVersion
     End Function
 
     Public Function SoftwareNeedsUpdate() As Boolean
-        Dim tblGeneric As New DataSet("API.Generic.CheckForNewVersion")
         ' A missing executable counts as needing an update.
         If (System.IO.File.Exists("ObnoVik.exe") = False) Then Return True
-        Dim G As New ArrayList
-        G.Add(New String() {"version", FileVersionInfo.GetVersionInfo("ObnoVik.exe").ProductVersion})
-        Dim objXMLReader As Xml.XmlTextReader = GetXMLResponse("checkupdate", G)
+        Dim Params As New ArrayList
+        Params.Add(New String() {"version", FileVersionInfo.GetVersionInfo("ObnoVik.exe").ProductVersion})
+        Dim objXMLReader As Xml.XmlTextReader = GetXMLResponse("checkupdate", Params)
         Dim tblResponse As New DataSet
         tblResponse.ReadXml(objXMLReader)
 

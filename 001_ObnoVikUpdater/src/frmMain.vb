@@ -6,10 +6,10 @@ Public Class frmMain
 
     Private Sub SetControlPropertyValue(ByVal oControl As Control, ByVal propName As String, ByVal propValue As Object)
         If oControl.InvokeRequired Then
-            Dim d As New SetControlValueCallback(AddressOf SetControlPropertyValue)
-            oControl.Invoke(d, New Object() {oControl, propName, propValue})
+            Dim callback As New SetControlValueCallback(AddressOf SetControlPropertyValue)
+            oControl.Invoke(callback, New Object() {oControl, propName, propValue})
         Else
-            Dim t As Type = oControl.[GetType]()
+            Dim t As Type = oControl.GetType()
             Dim props As PropertyInfo() = t.GetProperties()
 
             For Each p As PropertyInfo In props
@@ -24,9 +24,9 @@ Public Class frmMain
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         WebBrowser1.Navigate("https://www.vendor.example/changelog.php?lang=en")
         Application.DoEvents()
-        Dim c As New ObnoVik.Updater.CheckForNewVersion
+        Dim check As New CheckForNewVersion
 
-        If c.SoftwareNeedsUpdate() Then
+        If check.SoftwareNeedsUpdate() Then
             KryptonButtonUpdate.Enabled = True
             SetControlPropertyValue(KryptonLabelStatus, "text", "Software needs to be updated, version " & CheckForNewVersion.CurrentVersion())
             SetVisibleIcon(PictureBoxNotOk)
@@ -72,18 +72,18 @@ Public Class frmMain
                     Dim text As String = sr.ReadToEnd()
                     SetControlPropertyValue(ProgressBar1, "maximum", Split(text, vbCrLf).Count() + 1)
                     SetControlPropertyValue(ProgressBar1, "value", 1)
-                    For Each i As String In Split(text, vbCrLf)
-                        If i = "" Then Continue For
-                        Dim filename As String = Split(i, "|")(0)
-                        Dim downloadurl As String = Split(i, "|")(1)
-                        SetControlPropertyValue(KryptonLabelStatus, "text", "Downloading " & downloadurl & "...")
+                    For Each line As String In Split(text, vbCrLf)
+                        If line = "" Then Continue For
+                        Dim url As String = Split(line, "|")(0)
+                        Dim filename As String = Split(line, "|")(1)
+                        SetControlPropertyValue(KryptonLabelStatus, "text", "Downloading " & filename & "...")
                         SetVisibleIcon(PictureBoxDownload)
                         Application.DoEvents()
-                        If Not IsInsideFolder(".", downloadurl) Then
+                        If Not IsInsideFolder(".", filename) Then
                             SetControlPropertyValue(ProgressBar1, "value", ProgressBar1.Value + 1)
                             Continue For
                         End If
-                        wc.DownloadFile(filename, downloadurl)
+                        wc.DownloadFile(url, filename)
                         SetControlPropertyValue(ProgressBar1, "value", ProgressBar1.Value + 1)
                         Threading.Thread.Sleep(500)
                     Next
