@@ -22,7 +22,7 @@ Namespace Global.ObnoVik.Client
             ' The runas verb needs UseShellExecute set to True; it shows the elevation prompt.
             startInfo.Verb = "runas"
             Try
-                Dim p As Process = Process.Start(startInfo)
+                Process.Start(startInfo)
             Catch ex As Win32Exception
                 'If you cancel the dialog, this will be called.
                 Return
