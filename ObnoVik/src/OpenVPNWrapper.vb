@@ -232,9 +232,6 @@ Public Class OpenVPNWrapper
                 ' error text that is still in the file.
                 If Right(lines(UBound(lines) - 1), Len("Initialization Sequence Completed")) = "Initialization Sequence Completed" Then ' Connection initialized
                     RaiseEvent IsSecure()
-                    sr.Close()
-                    LogStream.Close()
-                    LogStream.Dispose()
                     Exit While
                 ElseIf Right(lines(UBound(lines) - 1), Len("SIGTERM[soft,auth-failure] received, process exiting")) = "SIGTERM[soft,auth-failure] received, process exiting" Then 'A Single Strange Error has Occured
                     ' Usually: Wrong username or password
@@ -288,18 +285,11 @@ Public Class OpenVPNWrapper
                         dialog.ShowDialog(MainForm)
                     End If
 
-                    sr.Close()
-                    LogStream.Close()
-                    LogStream.Dispose()
-
                     ' Close all instances of OpenVPN
                     modMain.CloseAllInstancesOfOpenVPN()
                     Exit While
                 ElseIf Right(lines(UBound(lines) - 1), Len("SIGTERM[soft,tun-stop] received, process exiting")) = "SIGTERM[soft,tun-stop] received, process exiting" Then
                     modMain.SigConnect(username, password)
-                    sr.Close()
-                    LogStream.Close()
-                    LogStream.Dispose()
                     Exit While
                 ElseIf logtext.Contains("There are no TAP-Win32 adapters on this system.") = True Then
                     ' Reinstall TAP drivers
@@ -311,9 +301,6 @@ Public Class OpenVPNWrapper
 
                     modMain.SigConnect(username, password)
 
-                    sr.Close()
-                    LogStream.Close()
-                    LogStream.Dispose()
                     Exit While
                 ElseIf logtext.Contains("All TAP-Win32 adapters on this system are currently in use.") = True Then
                     modMain.SigMsg(modTranslate.Translate("The TAP driver is busy, trying to reinstall") & "...")
@@ -326,16 +313,10 @@ Public Class OpenVPNWrapper
 
                     ' Re-Establish the connection
                     modMain.SigConnect(username, password)
-                    sr.Close()
-                    LogStream.Close()
-                    LogStream.Dispose()
                     Exit While
                 ElseIf logtext.Contains("[HOST_NOT_FOUND]") = True Then
                     RaiseEvent IsUnsecure()
                     modMain.SigMsg(modTranslate.Translate("Could not connect, verify the computers connection to the internet"))
-                    sr.Close()
-                    LogStream.Close()
-                    LogStream.Dispose()
 
                     ' Close all instances of OpenVPN
                     modMain.CloseAllInstancesOfOpenVPN()
@@ -344,9 +325,6 @@ Public Class OpenVPNWrapper
                 ElseIf logtext.Contains("TCP/UDP: Closing socket") = True Then
                     RaiseEvent IsUnsecure()
                     modMain.SigMsg(modTranslate.Translate("Connection disrupted, the client is not connected"))
-                    sr.Close()
-                    LogStream.Close()
-                    LogStream.Dispose()
 
                     ' Close all instances of OpenVPN
                     modMain.CloseAllInstancesOfOpenVPN()
@@ -354,18 +332,11 @@ Public Class OpenVPNWrapper
                 ElseIf logtext.Contains("[soft,connection-reset]") = True Then
                     RaiseEvent IsUnsecure()
                     modMain.SigMsg(modTranslate.Translate("Connection disrupted, the client is not connected"))
-                    sr.Close()
-                    LogStream.Close()
-                    LogStream.Dispose()
 
                     ' Close all instances of OpenVPN
                     modMain.CloseAllInstancesOfOpenVPN()
                     Exit While
                 End If
-
-                sr.Close()
-                LogStream.Close()
-                LogStream.Dispose()
             Catch
 
             End Try

@@ -298,7 +298,6 @@ Public Class frmNewLayout
                                             Thread.Sleep(300)
                                             Shell("ObnoVik.Updater.exe", AppWinStyle.NormalFocus, False)
                                             Application.Exit()
-                    Case Else : HasAskedForUpdate = True
                 End Select
             End If
         End If
