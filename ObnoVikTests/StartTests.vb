@@ -61,6 +61,22 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AdministratorRightsCancelEndsTheProgram()
+        ' Ending the program closes every open window, and an earlier test's main window would end
+        ' the test process through SigEnd.
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            open.Dispose()
+        Next
+        Dim splash As New Form
+        splash.Show()
+        Dim dialog As New dlgUAC
+        dialog.Show()
+        dialog.KryptonButtonCancel.PerformClick()
+        Assert.Equal(DialogResult.Abort, dialog.DialogResult)
+        Assert.True(splash.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub UpdaterFetchesTheListedFilesAndOffersRetryWhenOneFails()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "obnovik-update-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Shown at start when the program runs without administrator rights. Restart starts it again
-''' elevated and ends this copy; Cancel returns Abort, which ends the start.
+''' elevated and ends this copy; Cancel returns Abort and ends the program.
 ''' </summary>
 Public Class dlgUAC
     Implements ITranslateable
@@ -23,5 +23,9 @@ Public Class dlgUAC
     ''' </summary>
     Private Sub KryptonButtonRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButtonRestart.Click
         ObnoVik.Client.UAC.RestartElevated()
+    End Sub
+
+    Private Sub KryptonButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButtonCancel.Click
+        Application.Exit()
     End Sub
 End Class
